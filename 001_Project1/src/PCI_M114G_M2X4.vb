@@ -140,7 +140,7 @@ Friend Class PCI_M114G_M2X4
 		'Initialize_PCI-M114G Click
 		Dim lCardNum As Short 'M114G cardNumber
 		Dim lrtn As Short 'Check the function of the initial fail or not.
-		lrtn = M114g_V1.B_m114g_initial(lCardNum) ' Initial M114g
+		lrtn = CM114g.CS_m114g_initial(lCardNum) ' Initial M114g
 		If lrtn = 0 Then
 			gbolOpenCard = True
 		Else
@@ -152,7 +152,7 @@ Friend Class PCI_M114G_M2X4
 		End If
 		' The ring is opened only after a successful initial. Card 0 is always the one used.
 		If gbolOpenCard = True Then
-			M114g_V1.B_m114g_open_mnet(0)
+			CM114g.CS_m114g_open_mnet(0)
 		End If
 	End Sub
 	'//****************************************************************************
@@ -332,7 +332,7 @@ Friend Class PCI_M114G_M2X4
 		'Start watch dog toneget communication status (111)
 		'Watch Dog ON
 		'ButWatchDog button
-		Dim sa As API.SECURITY_ATTRIBUTES
+		Dim sa As CM114g.SECURITY_ATTRIBUTES
 		Dim idx As Short
 		'''''''''''''''''''''''
 		' SET RING PARAMETER
@@ -354,7 +354,7 @@ Friend Class PCI_M114G_M2X4
 		CMNet.B_mnet_set_ring_config(m_SelectedRingNo, m_Baudrate)
 		' Win32 CreateEvent with these arguments makes a manual-reset event that starts
 		' unsignaled. The handle is given to the soft watchdog below.
-		hEvent = API.CreateEvent(sa, True, False, "")
+		hEvent = CM114g.CreateEvent(sa, True, False, "")
 		'********************************************
 		' * Set PROP_QUALITY_PARAM that set good quality parameters
 		' * PARAMETER RING    : Ring Number

@@ -12,7 +12,7 @@ public partial class Global
     /// path with fType 0 or 1, so it must be non-null only there. For any other fType, an empty
     /// Value changes nothing and writes nothing.
     /// </summary>
-    public static void Set_INIValue(string ItemName, int i, string Value, StreamWriter sw, short fType)
+    public static void Set_INIValue(string ItemName, int i, string Value, StreamWriter sw, short fType = 0)
     {
         //6020 mode
         if (Value != "")

@@ -78,6 +78,7 @@ public partial class Global
 
 
    public static int hardwaresel = 0;
+   public enum hardware { HW_314 = m314_select }
 
    /// <summary>
    /// Card and axis state is shared through statics, so every form sees and changes the same

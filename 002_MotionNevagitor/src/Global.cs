@@ -26,14 +26,14 @@ public partial class Global
             if (_giSelectAxis == AxisNumber)
             {
                 _giSelectAxis = 0;
-                syntek_select_card_inc();
+                dalreto_select_card_inc();
             }
             // Decrementing a ushort 0 gives 0xFFFF. That wraps to the last axis (3) and moves to
             // the previous card.
             if (_giSelectAxis == 0xFFFF)
             {
                 _giSelectAxis = (AxisNumber - 1);
-                syntek_select_card_dec();
+                dalreto_select_card_dec();
             }
         }
     }
@@ -277,27 +277,27 @@ public partial class Global
             {
                 // The axis argument is local to the card (0 to 3). The array index adds the card's
                 // base of AxisNumber * card number.
-                ZendaVex.ZendaVex_code.syntek_set_alm(giSelectCardArrary[i], (ushort)j, alm_logic[j + AxisNumber * giSelectCardArrary[i]], alm_mode[j + AxisNumber * giSelectCardArrary[i]]);
-                ZendaVex.ZendaVex_code.syntek_set_inp(giSelectCardArrary[i], (ushort)j, inp_enable[j + AxisNumber * giSelectCardArrary[i]], inp_logic[j + AxisNumber * giSelectCardArrary[i]]);
-                ZendaVex.ZendaVex_code.syntek_set_el(giSelectCardArrary[i], (ushort)j, el_mode[j + AxisNumber * giSelectCardArrary[i]]);
-                ZendaVex.ZendaVex_code.syntek_set_ell(giSelectCardArrary[i], (ushort)j, ell_logic[j + AxisNumber * giSelectCardArrary[i]]);
-                ZendaVex.ZendaVex_code.syntek_set_home_config(giSelectCardArrary[i], (ushort)j, home_move_mode[j + AxisNumber * giSelectCardArrary[i]], org_logic[j + AxisNumber * giSelectCardArrary[i]], ez_logic[j + AxisNumber * giSelectCardArrary[i]], ez_count[j + AxisNumber * giSelectCardArrary[i]], ERC_output[j + AxisNumber * giSelectCardArrary[i]]);
-                ZendaVex.ZendaVex_code.syntek_set_ltc_logic(giSelectCardArrary[i], (ushort)j, ltc_logic[j + AxisNumber * giSelectCardArrary[i]]);
-                ZendaVex.ZendaVex_code.syntek_set_erc(giSelectCardArrary[i], (ushort)j, erc_logic[j + AxisNumber * giSelectCardArrary[i]], ERC_time[j + AxisNumber * giSelectCardArrary[i]]);
-                ZendaVex.ZendaVex_code.syntek_set_sd(giSelectCardArrary[i], (ushort)j, sd_enable[j + AxisNumber * giSelectCardArrary[i]], sd_logic[j + AxisNumber * giSelectCardArrary[i]], sd_latch[j + AxisNumber * giSelectCardArrary[i]], sd_mode[j + AxisNumber * giSelectCardArrary[i]]);
+                ZendaVex.ZendaVex_code.dalreto_set_alm(giSelectCardArrary[i], (ushort)j, alm_logic[j + AxisNumber * giSelectCardArrary[i]], alm_mode[j + AxisNumber * giSelectCardArrary[i]]);
+                ZendaVex.ZendaVex_code.dalreto_set_inp(giSelectCardArrary[i], (ushort)j, inp_enable[j + AxisNumber * giSelectCardArrary[i]], inp_logic[j + AxisNumber * giSelectCardArrary[i]]);
+                ZendaVex.ZendaVex_code.dalreto_set_el(giSelectCardArrary[i], (ushort)j, el_mode[j + AxisNumber * giSelectCardArrary[i]]);
+                ZendaVex.ZendaVex_code.dalreto_set_ell(giSelectCardArrary[i], (ushort)j, ell_logic[j + AxisNumber * giSelectCardArrary[i]]);
+                ZendaVex.ZendaVex_code.dalreto_set_home_config(giSelectCardArrary[i], (ushort)j, home_move_mode[j + AxisNumber * giSelectCardArrary[i]], org_logic[j + AxisNumber * giSelectCardArrary[i]], ez_logic[j + AxisNumber * giSelectCardArrary[i]], ez_count[j + AxisNumber * giSelectCardArrary[i]], ERC_output[j + AxisNumber * giSelectCardArrary[i]]);
+                ZendaVex.ZendaVex_code.dalreto_set_ltc_logic(giSelectCardArrary[i], (ushort)j, ltc_logic[j + AxisNumber * giSelectCardArrary[i]]);
+                ZendaVex.ZendaVex_code.dalreto_set_erc(giSelectCardArrary[i], (ushort)j, erc_logic[j + AxisNumber * giSelectCardArrary[i]], ERC_time[j + AxisNumber * giSelectCardArrary[i]]);
+                ZendaVex.ZendaVex_code.dalreto_set_sd(giSelectCardArrary[i], (ushort)j, sd_enable[j + AxisNumber * giSelectCardArrary[i]], sd_logic[j + AxisNumber * giSelectCardArrary[i]], sd_latch[j + AxisNumber * giSelectCardArrary[i]], sd_mode[j + AxisNumber * giSelectCardArrary[i]]);
                 // The stored factor is cast to uint, so a negative value would reach the card as a
                 // large unsigned number.
-                ZendaVex.ZendaVex_code.syntek_set_int_factor(giSelectCardArrary[i], (ushort)j, (uint)int_factor[j + AxisNumber * giSelectCardArrary[i]]);
-                ZendaVex.ZendaVex_code.syntek_set_pls_outmode(giSelectCardArrary[i], (ushort)j, Pulse_output_mode[j + AxisNumber * giSelectCardArrary[i]]);
-                ZendaVex.ZendaVex_code.syntek_set_feedback_src(giSelectCardArrary[i], (ushort)j, Pulse_input_source[j + AxisNumber * giSelectCardArrary[i]]);
-                ZendaVex.ZendaVex_code.syntek_set_pls_iptmode(giSelectCardArrary[i], (ushort)j, Pulse_input_mode[j + AxisNumber * giSelectCardArrary[i]], Pulse_input_logic[j + AxisNumber * giSelectCardArrary[i]]);
-                ZendaVex.ZendaVex_code.syntek_set_move_ratio(giSelectCardArrary[i], (ushort)j, move_ratio[j + AxisNumber * giSelectCardArrary[i]]);
+                ZendaVex.ZendaVex_code.dalreto_set_int_factor(giSelectCardArrary[i], (ushort)j, (uint)int_factor[j + AxisNumber * giSelectCardArrary[i]]);
+                ZendaVex.ZendaVex_code.dalreto_set_pls_outmode(giSelectCardArrary[i], (ushort)j, Pulse_output_mode[j + AxisNumber * giSelectCardArrary[i]]);
+                ZendaVex.ZendaVex_code.dalreto_set_feedback_src(giSelectCardArrary[i], (ushort)j, Pulse_input_source[j + AxisNumber * giSelectCardArrary[i]]);
+                ZendaVex.ZendaVex_code.dalreto_set_pls_iptmode(giSelectCardArrary[i], (ushort)j, Pulse_input_mode[j + AxisNumber * giSelectCardArrary[i]], Pulse_input_logic[j + AxisNumber * giSelectCardArrary[i]]);
+                ZendaVex.ZendaVex_code.dalreto_set_move_ratio(giSelectCardArrary[i], (ushort)j, move_ratio[j + AxisNumber * giSelectCardArrary[i]]);
             }
         }
 
     }
 
-    public static void syntek_select_card_inc()
+    public static void dalreto_select_card_inc()
     {
         // On M114G the selection steps through card numbers 0 to giNumberOfCard - 1 directly. This
         // assumes those cards are numbered contiguously from 0.
@@ -324,7 +324,7 @@ public partial class Global
         }
     }
 
-    public static void syntek_select_card_dec()
+    public static void dalreto_select_card_dec()
     {
         if (hardwaresel == m114g_select)
         {
@@ -358,7 +358,7 @@ public partial class Global
     /// M114G this is card * 4, so card 3 shows axes starting at 12. Other card types always start
     /// at 0.
     /// </summary>
-    public static int syntekAxisTxt()
+    public static int dalretoAxisTxt()
     {
         switch (hardwaresel)
         {

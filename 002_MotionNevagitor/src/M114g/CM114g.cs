@@ -19,6 +19,12 @@ namespace M114g
         //  You should define the following For-VC structure(SECURITY_ATTRIBUTES) beforehand.
         //  (This structure define the pwnerless semaphores that will be opened 
         //   and the secure setting that will implement this process) 
+        public struct SECURITY_ATTRIBUTES
+        {
+            public Int32 nLength;
+            public Int32 lpSecurityDescriptor;
+            public Int32 bInheritHandle;
+        }
 
 
         //  線程定義 INFINITE

@@ -53,8 +53,8 @@ namespace Motion_Nevagitor.Option
                 plimit = int.Parse(TB_Plimit.Text);
                 nlimit = int.Parse(TB_Nlimit.Text);
 
-                ZendaVex.ZendaVex_code.syntek_set_soft_limit(Global.giSelectCard, Global.giSelectAxis, plimit, nlimit);
-                ZendaVex.ZendaVex_code.syntek_enable_soft_limit(Global.giSelectCard, Global.giSelectAxis, 1);
+                ZendaVex.ZendaVex_code.dalreto_set_soft_limit(Global.giSelectCard, Global.giSelectAxis, plimit, nlimit);
+                ZendaVex.ZendaVex_code.dalreto_enable_soft_limit(Global.giSelectCard, Global.giSelectAxis, 1);
                 Global.enable_soft_limit[Global.giSelectCard * 4 + Global.giSelectAxis] = 1;
 
                 button_enable.Enabled = false;
@@ -69,7 +69,7 @@ namespace Motion_Nevagitor.Option
 
         private void button_disable_Click(object sender, EventArgs e)
         {
-            ZendaVex.ZendaVex_code.syntek_disable_soft_limit(Global.giSelectCard, Global.giSelectAxis);
+            ZendaVex.ZendaVex_code.dalreto_disable_soft_limit(Global.giSelectCard, Global.giSelectAxis);
             Global.enable_soft_limit[Global.giSelectCard * 4 + Global.giSelectAxis] = 0;
 
             button_enable.Enabled = true;
@@ -80,13 +80,13 @@ namespace Motion_Nevagitor.Option
 
         private void SelectCard_btn_inc_Click(object sender, EventArgs e)
         {
-            Global.syntek_select_card_inc();
+            Global.dalreto_select_card_inc();
             showform();
         }
 
         private void SelectCard_btn_dec_Click(object sender, EventArgs e)
         {
-            Global.syntek_select_card_dec();
+            Global.dalreto_select_card_dec();
             showform();
 
         }
