@@ -439,14 +439,11 @@ public partial class Global
                 //---------------------------------------------------------------
                 str = m314_ltc_src[i].ToString();
                 ini.IniWriteValue("CARD" + card_index.ToString(), "AxisNo" + (i % 4).ToString() + ".m314_ltc_src", str);
-                // Each key here is paired with the value on the line above it, and the loader
-                // expects that exact pairing. Changing a key or a field on only one side moves the
-                // value into a different setting when the file is read back.
-                str = Pulse_output_mode[i].ToString();
-                ini.IniWriteValue("CARD" + card_index.ToString(), "AxisNo" + (i % 4).ToString() + ".m314_Pulse_output_width", str);
                 str = m314_Pulse_output_width[i].ToString();
-                ini.IniWriteValue("CARD" + card_index.ToString(), "AxisNo" + (i % 4).ToString() + ".m314_PlsOutFastMode", str);
+                ini.IniWriteValue("CARD" + card_index.ToString(), "AxisNo" + (i % 4).ToString() + ".m314_Pulse_output_width", str);
                 str = m314_PlsOutFastMode[i].ToString();
+                ini.IniWriteValue("CARD" + card_index.ToString(), "AxisNo" + (i % 4).ToString() + ".m314_PlsOutFastMode", str);
+                str = Pulse_output_mode[i].ToString();
                 ini.IniWriteValue("CARD" + card_index.ToString(), "AxisNo" + (i % 4).ToString() + ".Pulse_Output_Mode", str);
                 //---------------------------------------------------------------
                 str = Pulse_input_source[i].ToString();

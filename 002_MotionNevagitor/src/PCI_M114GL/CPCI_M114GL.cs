@@ -25,7 +25,7 @@ namespace PCI_M114GL
         /// as long as the link is active; a delegate that is only a local is collectable while
         /// native code still holds its pointer.
         /// </summary>
-        public delegate void PM114GLUserCbk(UInt16 CardNo, byte[] Param1, byte[] Param2);
+        public delegate void PM114GLUserCbk(UInt16 CardNo, [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPArray, SizeConst = 4)] byte[] Param1, [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPArray, SizeConst = 4)] byte[] Param2);
 
         /// <summary>
         /// Timeout value that makes WaitForSingleObject wait with no limit. It is declared unsigned

@@ -134,13 +134,13 @@ namespace Motion_Nevagitor.Option
             // Masks for inputs 0 to 3, one bit each.
             int[] a = new int[4] { 1, 2, 4, 8 };
             // TTL inputs are read for every card type, even when their group is hidden.
-            ZendaVex.ZendaVex_code.dalreto_ttl_input((short)Global.giSelectCard, ref in_ttl_sts);
+            ZendaVex.ZendaVex_code.dalreto_ttl_input(Global.giSelectCard, ref in_ttl_sts);
 
             switch (Global.hardwaresel)
             {
                 case 1:
                 case 2:
-                    ZendaVex.ZendaVex_code.dalreto_axis_input((short)Global.giSelectCard, ref in_axis_sts);
+                    ZendaVex.ZendaVex_code.dalreto_axis_input(Global.giSelectCard, ref in_axis_sts);
 
                     // Cards 1 and 2 report three axis inputs in one status word, and the fourth
                     // lamp is hidden at load.
@@ -229,7 +229,7 @@ namespace Motion_Nevagitor.Option
                 {
                     Global.TTLDo[Global.giSelectCard] = (ushort)(Global.TTLDo[Global.giSelectCard] - (ushort)(Math.Pow(2, i)));
                 }
-                ZendaVex.ZendaVex_code.dalreto_ttl_output((short)Global.giSelectCard, (short)i, 0);
+                ZendaVex.ZendaVex_code.dalreto_ttl_output(Global.giSelectCard, (short)i, 0);
             }
             else
             {
@@ -240,7 +240,7 @@ namespace Motion_Nevagitor.Option
                 {
                     Global.TTLDo[Global.giSelectCard] = (ushort)(Global.TTLDo[Global.giSelectCard] + Math.Pow(2, i));
                 }
-                ZendaVex.ZendaVex_code.dalreto_ttl_output((short)Global.giSelectCard, (short)i, 1);
+                ZendaVex.ZendaVex_code.dalreto_ttl_output(Global.giSelectCard, (short)i, 1);
             }
         }
 
@@ -260,7 +260,7 @@ namespace Motion_Nevagitor.Option
                 {
                     case 1 :
                     case 2 :
-                        ZendaVex.ZendaVex_code.dalreto_axis_output((short)Global.giSelectCard, (ushort)i, 0);
+                        ZendaVex.ZendaVex_code.dalreto_axis_output(Global.giSelectCard, (ushort)i, 0);
                         break;
                     case 3 :
                         PCI_M314.CPCI_M314.CS_m314_dio_output(Global.giSelectCard, (ushort)i, 0);
@@ -281,7 +281,7 @@ namespace Motion_Nevagitor.Option
                     case 1:
                     case 2:
                     
-                        ZendaVex.ZendaVex_code.dalreto_axis_output((short)Global.giSelectCard, (ushort)i, 1);
+                        ZendaVex.ZendaVex_code.dalreto_axis_output(Global.giSelectCard, (ushort)i, 1);
                         break;
                     case 3:
                         PCI_M314.CPCI_M314.CS_m314_set_dio_output(Global.giSelectCard, (ushort)i, 1);
