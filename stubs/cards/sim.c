@@ -144,7 +144,7 @@ static void drop(sim_axis_t *a)
 }
 
 /* Moves an axis's counters to command c, checking comparators; returns 0 or SIM_EV_LIMIT. */
-static int place(sim_axis_t *a, double c, double dt)
+static int place(sim_axis_t *a, double c, double sp)
 {
     int lim = 0;
     if (a->soft_on && c > a->plim && c > a->cmd) {
@@ -182,8 +182,7 @@ static int place(sim_axis_t *a, double c, double dt)
     a->cmd = c;
     a->pos += d;
     a->general += d;
-    if (dt > 0)
-        a->speed = fabs(d) / dt;
+    a->speed = fabs(sp);
     return lim ? SIM_EV_LIMIT : 0;
 }
 
@@ -217,12 +216,16 @@ static void step(sim_path_t *p, double dt)
     }
     double f = isfinite(p->L) && p->L > 0 ? p->s / p->L : 0;
     for (int i = 0; i < p->n; i++) {
-        double c = end == SIM_EV_END + 1 ? p->en[i] : p->st[i] + p->unit[i] * p->s;
-        if (p->arc && i < 2 && end != SIM_EV_END + 1) {
-            double ang = p->a0 + p->sweep * f;
-            c = i ? p->cy + p->r * sin(ang) : p->cx + p->r * cos(ang);
+        /* whole pulses on the way, the exact end point at the end */
+        double c = nearbyint(p->st[i] + p->unit[i] * p->s), sp = p->v * p->unit[i];
+        if (p->arc && i < 2) {
+            double ang = p->a0 + p->sweep * f, k = p->r * p->sweep / p->L;
+            c = nearbyint(i ? p->cy + p->r * sin(ang) : p->cx + p->r * cos(ang));
+            sp = p->v * k * (i ? cos(ang) : sin(ang));
         }
-        if (p->ax[i]->path == p && place(p->ax[i], c, dt))
+        if (end == SIM_EV_END + 1)
+            c = p->en[i];
+        if (p->ax[i]->path == p && place(p->ax[i], c, sp))
             end = SIM_EV_LIMIT + 1;
     }
     if (end)

@@ -40,7 +40,7 @@ namespace Motion_Nevagitor
         {
             Text = "Motion Navigator";
             IsMdiContainer = true;
-            WindowState = FormWindowState.Maximized;
+            Size = new System.Drawing.Size(1280, 960);
             MainMenuStrip = new MenuStrip();
             Controls.Add(MainMenuStrip);
             BuildMenu();
