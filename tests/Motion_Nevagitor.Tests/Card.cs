@@ -37,6 +37,28 @@ static class Card
 
     public static void Click(Form form, string button) => Get<Button>(form, button).PerformClick();
 
+    // Runs an action that shows a message box, closes the box as the user does and returns its text.
+    public static string Answer(Action action)
+    {
+        string text = null;
+        using (var timer = new System.Windows.Forms.Timer { Interval = 50 })
+        {
+            timer.Tick += (s, e) =>
+            {
+                foreach (Form box in Application.OpenForms)
+                    if (box.GetType().Name == "MessageBoxForm")
+                    {
+                        text = (string)box.GetType().GetField("msgbox_text", BindingFlags.NonPublic | BindingFlags.Instance).GetValue(box);
+                        box.Close();
+                        return;
+                    }
+            };
+            timer.Start();
+            action();
+        }
+        return text;
+    }
+
     public static void Pump(int ms)
     {
         for (int t = 0; t < ms; t += 20)

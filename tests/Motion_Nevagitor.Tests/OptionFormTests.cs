@@ -1,11 +1,45 @@
+using System.Collections;
+using System.Drawing;
 using System.Windows.Forms;
+using System.Windows.Forms.DataVisualization.Charting;
 using Motion_Nevagitor;
 using Motion_Nevagitor.Option;
+using Motion_Nevagitor.Option.Compare;
 using Xunit;
 using ZendaVex;
 
 public class OptionFormTests
 {
+    // A12: a TTL output switched on reads back on the TTL input lamp.
+    [Fact]
+    public void Ttl_output_reads_back_as_input()
+    {
+        using (var form = Card.Open<frmDio>(Global.m114g_select))
+        {
+            Card.Get<CheckBox>(form, "CB_TTL_DO_2").Checked = true;
+            Card.Pump(300);
+            Assert.Equal(Color.LightGreen, Card.Get<Microsoft.VisualBasic.PowerPacks.OvalShape>(form, "OS_TTL_DI2").FillColor);
+
+            Card.Get<CheckBox>(form, "CB_TTL_DO_2").Checked = false;
+            Card.Pump(300);
+            Assert.Equal(Color.DarkGreen, Card.Get<Microsoft.VisualBasic.PowerPacks.OvalShape>(form, "OS_TTL_DI2").FillColor);
+        }
+    }
+
+    // A13: the step mode chosen reaches the card (the stand-in has no hand wheel or step switch
+    // to move the axis, so the card's manual mode is checked).
+    [Fact]
+    public void Step_mode_reaches_the_card()
+    {
+        using (var form = Card.Open<frmMof>(Global.m114g_select))
+        {
+            ushort mode = 0;
+            Card.Get<RadioButton>(form, "RB_STEP").Checked = true;
+            M114g.CM114g.CS_m114g_get_mof_status(0, ref mode);
+            Assert.Equal(3, mode);
+        }
+    }
+
     // A14: with the software limit enabled a move stops at the limit.
     [Fact]
     public void Move_stops_at_enabled_software_limit()
@@ -20,6 +54,64 @@ public class OptionFormTests
             Card.Click(form, "button_disable");
 
             Assert.Equal(500, Card.Command(0));
+        }
+    }
+
+    // A15: an automatic trigger every 100 from 100, five times, counts five passes of a move
+    // of 1000.
+    [Fact]
+    public void Auto_trigger_counts_passes()
+    {
+        using (var form = Card.Open<frm_Compare>(Global.m114gl_select))
+        {
+            Card.Get<RadioButton>(form, "RB_AutoCMP").Checked = true;
+            Card.Get<ComboBox>(form, "CMB_DIR").SelectedIndex = 0;
+            Card.Set(form, "TB_TriggerNumber", 5);
+            Card.Set(form, "TB_StartPos", 100);
+            Card.Set(form, "TB_Interval", 100);
+            Card.Click(form, "buttonSetAutoCMP");
+            ZendaVex_code.dalreto_start_tr_move(0, 0, 1000, 0, 100000, 0, 0);
+            Card.WaitDone();
+            Card.Pump(200);
+
+            Assert.Equal("5", Card.Get<TextBox>(form, "TB_CMP_STS").Text);
+        }
+    }
+
+    // A15 (M314): position compare from 100 to 500 every 100 counts five passes.
+    [Fact]
+    public void Position_compare_counts_passes()
+    {
+        using (var form = Card.Open<frm_Compare_314>(Global.m314_select))
+        {
+            Card.Set(form, "TB_StartPos", 100);
+            Card.Set(form, "TB_End_pos", 500);
+            Card.Set(form, "TB_Interval", 100);
+            Card.Click(form, "BTN_set");
+            ZendaVex_code.dalreto_start_tr_move(0, 0, 1000, 0, 100000, 0, 0);
+            Card.WaitDone();
+            Card.Pump(200);
+
+            Assert.Equal("5", Card.Get<TextBox>(form, "TB_cmp_count").Text);
+        }
+    }
+
+    // A16: with position X against position Y chosen, a line move adds points up to its end.
+    [Fact]
+    public void Trajectory_adds_points_while_axes_move()
+    {
+        using (var form = Card.Open<frmTrajectory>(Global.m114gl_select))
+        {
+            Card.Get<ComboBox>(form, "CB_AxisX").SelectedIndex = 5;
+            Card.Get<ComboBox>(form, "CB_AxisY").SelectedIndex = 6;
+            ushort[] axes = { 0, 1 };
+            ZendaVex_code.dalreto_start_tr_line2(0, ref axes, 1000, 500, 0, 3000, 0, 0);
+            Card.WaitDone();
+            Card.Pump(200);
+
+            var points = (IList)Card.Get<object>(Card.Get<Chart>(form, "chart_time").Series["Axis0"].Points, "List");
+            Assert.True(points.Count > 2);
+            Assert.Equal((1000.0, 500.0), ((double, double))points[points.Count - 1]);
         }
     }
 }

@@ -1,5 +1,7 @@
 using System.Windows.Forms;
 using Motion_Nevagitor;
+using Motion_Nevagitor.Help.Information;
+using Motion_Nevagitor.Option;
 using Xunit;
 using ZendaVex;
 
@@ -23,6 +25,39 @@ public class StatusAndInfoTests
             Assert.Equal("0", Card.Get<TextBox>(form, "TB_cmd_pos1").Text);
             Assert.Equal("0", Card.Get<TextBox>(form, "TB_FB_pos1").Text);
             Assert.Equal("0", Card.Get<TextBox>(form, "TB_tar_pos1").Text);
+        }
+    }
+
+    // A18: card information shows the version of the card of the chosen tab.
+    [Fact]
+    public void Card_information_shows_each_cards_version()
+    {
+        using (var form = Card.Open<frmInformation_314>(Global.m314_select))
+        {
+            Assert.Equal("Rev. A", Card.Get<TextBox>(form, "TB_cardver").Text);
+            Assert.Equal("256", Card.Get<TextBox>(form, "TB_firmwareVer").Text);
+
+            Card.Get<TabControl>(form, "tabControl_Card").SelectedIndex = 1;
+
+            Assert.Equal("Rev. B", Card.Get<TextBox>(form, "TB_cardver").Text);
+            Assert.Equal("257", Card.Get<TextBox>(form, "TB_firmwareVer").Text);
+        }
+    }
+
+    // A19: the serial number is shown from the card; a wrong key password is refused and the
+    // key settings stay hidden.
+    [Fact]
+    public void Serial_is_shown_and_a_wrong_key_password_is_refused()
+    {
+        using (var form = Card.Open<frmSeriesNumber>(Global.m114gl_select))
+        {
+            Card.Pump(100);
+            Assert.Equal("1716151413121110", Card.Get<Control>(form, "MTB_SN").Text);
+
+            Card.Set(form, "TB_keypw", "12345678");
+
+            Assert.Equal("Key password error!!", Card.Answer(() => Card.Click(form, "btn_keypw")));
+            Assert.False(Card.Get<GroupBox>(form, "GB_Change").Visible);
         }
     }
 }
