@@ -97,6 +97,9 @@ namespace Motion_Nevagitor
         void ChangeCardType(int type)
         {
             Settings.Default.Card_type = type;
+            // Mono saves a string setting that was never assigned as empty, so the language is
+            // assigned too.
+            Settings.Default.Language_set = Settings.Default.Language_set;
             Settings.Default.Save();
             foreach (Form child in MdiChildren)
                 child.Close();
