@@ -922,10 +922,8 @@ public partial class Global
                     sw.WriteLine("Load Default :[Card" + i + "] MotionNAVI. " + ItemName + " = " + Jog_TDec_Default);
                     break;
                 case "Step_TAcc":
-                    // Step_TAcc is filled from step_Speed_Default, and the report line prints that
-                    // same constant, so the log matches what was stored.
-                    Step_TAcc[i] = step_Speed_Default;
-                    sw.WriteLine("Load Default :[Card" + i + "] MotionNAVI. " + ItemName + " = " + step_Speed_Default);
+                    Step_TAcc[i] = Step_TAcc_Default;
+                    sw.WriteLine("Load Default :[Card" + i + "] MotionNAVI. " + ItemName + " = " + Step_TAcc_Default);
                     break;
                 case "Step_TDec":
                     Step_TDec[i] = Step_TDec_Default;
