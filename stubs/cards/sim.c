@@ -253,6 +253,19 @@ void sim_update(void)
     sim_unlock();
 }
 
+static struct { int n; typeof(fires[0]) f[256]; } batch;
+
+/* The callbacks run on a thread of their own that ends after each batch: a thread that has
+   called into the program stays attached to its runtime, which then cannot shut down. */
+static void *fire_batch(void *arg)
+{
+    (void)arg;
+    for (int i = 0; i < batch.n && !quit; i++)
+        if (fam.fire && sim_cards[batch.f[i].card].cb)
+            fam.fire(batch.f[i].card, batch.f[i].axis);
+    return NULL;
+}
+
 static void *run(void *arg)
 {
     (void)arg;
@@ -260,14 +273,13 @@ static void *run(void *arg)
         usleep(SIM_TICK_MS * 1000);
         sim_update();
         sim_lock();
-        int n = nfires;
-        typeof(fires[0]) f[256];
-        memcpy(f, fires, sizeof(f[0]) * n);
+        batch.n = nfires;
+        memcpy(batch.f, fires, sizeof(fires[0]) * nfires);
         nfires = 0;
         sim_unlock();
-        for (int i = 0; i < n && !quit; i++)
-            if (fam.fire && sim_cards[f[i].card].cb)
-                fam.fire(f[i].card, f[i].axis);
+        pthread_t t;
+        if (batch.n && !pthread_create(&t, NULL, fire_batch, NULL))
+            pthread_join(t, NULL);
     }
     return NULL;
 }

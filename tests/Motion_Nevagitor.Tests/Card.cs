@@ -37,7 +37,8 @@ static class Card
 
     public static void Click(Form form, string button) => Get<Button>(form, button).PerformClick();
 
-    // Runs an action that shows a message box, closes the box as the user does and returns its text.
+    // Runs an action that shows a message box, closes the box as the user does and returns its text
+    // (Mono's message box keeps it in msgbox_text).
     public static string Answer(Action action)
     {
         string text = null;

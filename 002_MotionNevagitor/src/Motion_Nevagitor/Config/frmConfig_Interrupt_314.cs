@@ -228,9 +228,9 @@ namespace Motion_Nevagitor.Config
             for (int i = 0; i < Global.giNumberOfCard; i++)
             {
                 ZendaVex.ZendaVex_code.dalreto_int_disable(Global.giSelectCardArrary[i]);
-                for (int j = 0; j < Global.giNumberOfCard; j++)
+                for (int j = 0; j < Global.AxisNumber; j++)
                 {
-                    Global.giInt_count[Global.giSelectCardArrary[i] + j] = 0;
+                    Global.giInt_count[Global.giSelectCardArrary[i] * Global.AxisNumber + j] = 0;
                 }
             }
 

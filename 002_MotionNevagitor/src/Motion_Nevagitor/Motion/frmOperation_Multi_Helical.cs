@@ -70,9 +70,7 @@ namespace Motion_Nevagitor.Motion
             TB_tacc.Text = Convert.ToString(Global.Helical_Tacc[Global.giSelectCard]);
             TB_tdec.Text = Convert.ToString(Global.Helical_Tdec[Global.giSelectCard]);
 
-            // With hardwaresel 1, neither branch runs, so the end boxes keep whatever text they
-            // already had.
-            if (Global.hardwaresel == 2)
+            if (Global.hardwaresel == 1 || Global.hardwaresel == 2)
             {
                 TB_distA_end.Text = Convert.ToString(Global.Helical_FirstAxis_End[Global.giSelectCard]);
                 TB_distB_end.Text = Convert.ToString(Global.Helical_SecondAxis_End[Global.giSelectCard]);
@@ -132,7 +130,7 @@ namespace Motion_Nevagitor.Motion
                     Global.Helical_Tacc[Global.giSelectCard] = double.Parse(TB_tacc.Text);
                     Global.Helical_Tdec[Global.giSelectCard] = double.Parse(TB_tdec.Text);
 
-                    if (Global.hardwaresel == 2)
+                    if (Global.hardwaresel == 1 || Global.hardwaresel == 2)
                     {
                         Global.Helical_FirstAxis_End[Global.giSelectCard] = double.Parse(TB_distA_end.Text);
                         Global.Helical_SecondAxis_End[Global.giSelectCard] = double.Parse(TB_distB_end.Text);
