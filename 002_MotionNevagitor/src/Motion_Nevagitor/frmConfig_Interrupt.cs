@@ -382,7 +382,7 @@ namespace Motion_Nevagitor
 
                     for (int j = 0; j < 4; j++)
                     {
-                        ZendaVex.ZendaVex_code.dalreto_set_int_factor(Global.giSelectCardArrary[i], (ushort)j, (uint)Global.int_factor[j + 4 * Global.giSelectCard]);
+                        ZendaVex.ZendaVex_code.dalreto_set_int_factor(Global.giSelectCardArrary[i], (ushort)j, (uint)Global.int_factor[j + 4 * Global.giSelectCardArrary[i]]);
                     }
 
                     CM114g.CS_m114g_int_control(Global.giSelectCardArrary[i], 1);
@@ -401,7 +401,7 @@ namespace Motion_Nevagitor
                                       
                     for (int j = 0; j < 4; j++)
                     {
-                        ZendaVex.ZendaVex_code.dalreto_set_int_factor(Global.giSelectCardArrary[i], (ushort)j, (uint)Global.int_factor[j + 4 * Global.giSelectCard]);
+                        ZendaVex.ZendaVex_code.dalreto_set_int_factor(Global.giSelectCardArrary[i], (ushort)j, (uint)Global.int_factor[j + 4 * Global.giSelectCardArrary[i]]);
                     }
                 }
             }

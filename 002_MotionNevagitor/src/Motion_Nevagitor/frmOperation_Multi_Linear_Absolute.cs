@@ -91,6 +91,7 @@ namespace Motion_Nevagitor
                 {
                     chk_rpt.Checked = false;
                 }
+                chk_svacc.Checked = Global.Linear_A_ChkSCurve[Global.giSelectCard] == 1;
                 TB_str_vel.Text = Convert.ToString(Global.Linear_A_StartVel[Global.giSelectCard]);
                 TB_max_vel.Text = Convert.ToString(Global.Linear_A_MaxVel[Global.giSelectCard]);
                 TB_acc_time.Text = Convert.ToString(Global.Linear_A_Tacc[Global.giSelectCard]);

@@ -267,7 +267,7 @@ namespace Motion_Nevagitor.Config
                     for (j = 0; j < 4; j++)
                     {
                         PCI_M314.CPCI_M314.CS_m314_int_enable(Global.giSelectCardArrary[i], (ushort)j);
-                        ZendaVex.ZendaVex_code.dalreto_set_int_factor(Global.giSelectCardArrary[i], (ushort)j, (UInt32)Global.int_factor[j + 4 * Global.giSelectCard]);
+                        ZendaVex.ZendaVex_code.dalreto_set_int_factor(Global.giSelectCardArrary[i], (ushort)j, (UInt32)Global.int_factor[j + 4 * Global.giSelectCardArrary[i]]);
                     }
                 }
             }

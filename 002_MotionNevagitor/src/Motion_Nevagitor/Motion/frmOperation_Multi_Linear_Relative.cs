@@ -87,6 +87,7 @@ namespace Motion_Nevagitor.Motion
             else
                 chk_rpt.Checked = false;
 
+            chk_svacc.Checked = Global.Linear_R_ChkSCurve[Global.giSelectCard] == 1;
             TB_str_vel.Text = Convert.ToString(Global.Linear_R_StartVel[Global.giSelectCard]);
             TB_max_vel.Text = Convert.ToString(Global.Linear_R_MaxVel[Global.giSelectCard]);
             TB_acc_time.Text = Convert.ToString(Global.Linear_R_Tacc[Global.giSelectCard]);

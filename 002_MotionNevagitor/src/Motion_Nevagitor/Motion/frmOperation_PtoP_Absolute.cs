@@ -1341,8 +1341,6 @@ namespace Motion_Nevagitor.Motion
                                 }
                                 RepStatus[i * 4 + j] = 5;
                                 break;
-                            // This wait always uses dalreto_motion_done, whatever the hardware
-                            // type.
                             case 5:
                                 if (RepGo[i * 4 + j] == 0)
                                 {
@@ -1351,6 +1349,11 @@ namespace Motion_Nevagitor.Motion
                                 else
                                 {
                                     done = ZendaVex.ZendaVex_code.dalreto_motion_done((ushort)i, (ushort)j);
+                                    if (Global.hardwaresel == 3)
+                                    {
+                                        PCI_M314.CPCI_M314.CS_m314_motion_done((ushort)i, (ushort)j, ref mtd);
+                                        done = mtd;
+                                    }
                                     if (done == 0)
                                     {
                                         // A repeat-stop request is checked only here, after the

@@ -60,8 +60,8 @@ namespace Motion_Nevagitor.Option
         private void showform()
         {
             // While set, TB_TextChanged does nothing. Otherwise each box filled below would parse
-            // all MPG boxes while some still hold the previous card's values, and store those
-            // under the new card.
+            // all boxes while some still hold the previous card's values, and store those under
+            // the new card.
             OnShowForm = 1;
             SelectCard_label.Text = "Card" + Global.giSelectCard;
             for (int i = 0; i < 4; i++)
@@ -110,9 +110,16 @@ namespace Motion_Nevagitor.Option
                         // boxes before it are already stored and later ones are not. An empty box
                         // also fails and shows the message.
                         Global.Hw_Speed[i + Global.giSelectCard * 4] = double.Parse(TB_MPG_Axis_arr[i].Text);
+                        Global.Jog_Speed[i + Global.giSelectCard * 4] = double.Parse(TB_JOG_Axis_arr[i].Text);
+                        Global.Step_Speed[i + Global.giSelectCard * 4] = double.Parse(TB_STEP_Axis_arr[i].Text);
+                        Global.step_dist[i + Global.giSelectCard * 4] = double.Parse(TB_STEP_Dist_Axis_arr[i].Text);
                     }
                     Global.Mpg_TAcc[Global.giSelectCard] = double.Parse(TB_MPG_Tacc.Text);
                     Global.Mpg_TDec[Global.giSelectCard] = double.Parse(TB_MPG_Tdec.Text);
+                    Global.Jog_TAcc[Global.giSelectCard] = double.Parse(TB_JOG_Tacc.Text);
+                    Global.Jog_TDec[Global.giSelectCard] = double.Parse(TB_JOG_Tdec.Text);
+                    Global.Step_TAcc[Global.giSelectCard] = double.Parse(TB_STEP_Tacc.Text);
+                    Global.Step_TDec[Global.giSelectCard] = double.Parse(TB_STEP_Tdec.Text);
                 }
                 catch { MessageBox.Show("Float Number required"); }
             }
