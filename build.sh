@@ -2,6 +2,5 @@
 # Builds the card stand-in libraries (stubs/cards), the library stand-ins, both programs and the tests.
 set -e
 cd "$(dirname "$0")"
-mkdir -p stubs/cards/build
-for f in stubs/cards/*.mk; do [ -e "$f" ] && make -s -C stubs/cards -f "$(basename "$f")"; done
+make -s -C stubs/cards -f cards.mk
 dotnet build All.slnx -nologo -v q -clp:ErrorsOnly
