@@ -1,7 +1,8 @@
 /* Stands in for the M114G card driver (M114G_V1_x64.dll): the _m114g_* entry points the
  * project calls, mapped onto the shared axis model in sim.c. Axis numbers are card * 4 + axis;
  * the axis arrays of line2/line3/r_arc2 hold axes of the card (0-3). Every call returns 0, or -1
- * for a card or axis that is not installed.
+ * for a card or axis that is not installed; _m114g_initial returns 24 when it finds no card.
+ * There is no hand panel: get_mof_status reports no axis or rate switch set.
  * motion_done: 0 stopped, 1 accelerating, 2 at speed, 3 decelerating.
  * io_status: bit 14 servo on (set_servo), bit 8 ERC (set_erc_on); no other input is wired.
  * Interrupt factor / status bits of this stand-in: 0x1 stop (end of move, stop, soft limit;
@@ -34,7 +35,7 @@ static const sim_family_t fam = {
 short _m114g_initial(short *existCards)
 {
     *existCards = (short)sim_open(&fam);
-    return *existCards ? 0 : -1;
+    return *existCards ? 0 : 24;
 }
 
 short _m114g_open_mnet(short cardNo) { CARD(cardNo); SIM_PUT(&c->set, "open_mnet", 1); return 0; }
@@ -96,7 +97,7 @@ short _m114g_manual_mpg(short CardNo, short MPG_axis_sel) { CARD(CardNo); SIM_PU
 short _m114g_get_mof_status(short CardNo, unsigned short *MOF_sts)
 {
     CARD(CardNo);
-    *MOF_sts = (unsigned short)sim_val(&c->set, "mof_config", 0);
+    *MOF_sts = 0;
     return 0;
 }
 

@@ -296,13 +296,13 @@ int sim_open(const sim_family_t *f)
     sim_lock();
     if (f)
         fam = *f;
+    const char *e = getenv("CARD_STUB_CARDS");
+    sim_ncards = e && *e ? atoi(e) : 1;
+    if (sim_ncards < 0)
+        sim_ncards = 0;
+    if (sim_ncards > SIM_MAX_CARDS)
+        sim_ncards = SIM_MAX_CARDS;
     if (!started) {
-        const char *e = getenv("CARD_STUB_CARDS");
-        sim_ncards = e && *e ? atoi(e) : 1;
-        if (sim_ncards < 0)
-            sim_ncards = 0;
-        if (sim_ncards > SIM_MAX_CARDS)
-            sim_ncards = SIM_MAX_CARDS;
         for (int c = 0; c <= SIM_MAX_CARDS; c++) {
             sim_cards[c].no = c;
             for (int i = 0; i < SIM_AXES; i++)

@@ -3,9 +3,9 @@
  * compiles sim.c in, so each library has its own private copy of this model (the sim_*
  * symbols are hidden, only the driver entry points are exported).
  *
- * Numbering: cards 0 .. sim_ncards-1 (env CARD_STUB_CARDS, default 1, at most SIM_MAX_CARDS),
- * 4 axes per card; sim_axis(card, axis) or sim_axn(card * 4 + axis) give the axis, NULL when
- * out of range.
+ * Numbering: cards 0 .. sim_ncards-1 (env CARD_STUB_CARDS read at each open, default 1, at most
+ * SIM_MAX_CARDS), 4 axes per card; sim_axis(card, axis) or sim_axn(card * 4 + axis) give the
+ * axis, NULL when out of range.
  *
  * Time: a background thread (started by sim_open) advances every axis every SIM_TICK_MS
  * from the monotonic clock and fires interrupts. All sim_* calls take the model lock

@@ -26,17 +26,18 @@ public class OptionFormTests
         }
     }
 
-    // A13: the step mode chosen reaches the card (the stand-in has no hand wheel or step switch
-    // to move the axis, so the card's manual mode is checked).
+    // A13: with no hand panel switch set, JOG keeps the axis picked on the form while the
+    // form's timer reads the panel.
     [Fact]
-    public void Step_mode_reaches_the_card()
+    public void Jog_keeps_the_axis_picked_on_the_form()
     {
         using (var form = Card.Open<frmMof>(Global.m114g_select))
         {
-            ushort mode = 0;
-            Card.Get<RadioButton>(form, "RB_STEP").Checked = true;
-            M114g.CM114g.CS_m114g_get_mof_status(0, ref mode);
-            Assert.Equal(3, mode);
+            Card.Get<RadioButton>(form, "RB_Axis_0").Checked = true;
+            Card.Get<RadioButton>(form, "RB_JOG").Checked = true;
+            Card.Pump(1000);
+            Assert.True(Card.Get<RadioButton>(form, "RB_Axis_0").Checked);
+            Assert.Equal(0, Global.giSelectAxis);
         }
     }
 

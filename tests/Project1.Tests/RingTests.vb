@@ -36,6 +36,36 @@ Public Class RingTests
 		WaitFor(Function() f.lblPos.Text = Pos And f.lblSpd.Text = "0")
 	End Sub
 
+	' Clicks a button that shows a message box, closes the box as the user does and returns its
+	' text (Mono's message box keeps it in msgbox_text).
+	Private Shared Function Answer(ByVal Button As Button) As String
+		Dim Text As String = Nothing
+		Dim t As New Timer With {.Interval = 50}
+		AddHandler t.Tick, Sub()
+			For Each Box As Form In Application.OpenForms
+				If Box.GetType().Name = "MessageBoxForm" Then
+					Text = Box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Box)
+					Box.Close()
+					Exit For
+				End If
+			Next
+		End Sub
+		t.Start()
+		Button.PerformClick()
+		t.Dispose()
+		Return Text
+	End Function
+
+	<Fact> Public Sub B1_Initial_without_a_card_says_so()
+		Dim Cards As String = Environment.GetEnvironmentVariable("CARD_STUB_CARDS")
+		Environment.SetEnvironmentVariable("CARD_STUB_CARDS", "0")
+		Dim f As New PCI_M114G_M2X4
+		f.Show()
+		Dim Text As String = Answer(f.cmdInit)
+		Environment.SetEnvironmentVariable("CARD_STUB_CARDS", Cards)
+		Assert.Equal("No PCIM114G Card!!!", Text)
+	End Sub
+
 	<Fact> Public Sub B1_Initial_opens_the_ring_and_its_slave()
 		Assert.Equal({"0"}, Opened().cmbIP.Items.Cast(Of String)())
 	End Sub
