@@ -890,15 +890,14 @@ public partial class Global
                             Compare_auto_StrPos[j] = tmpCompare_auto_StrPos[j];
                         }
                         //M114
-                        for (int j = 0; j < 48; j++)
+                        for (int j = 47; j >= 0; j--)
                         {
                             // The latch values read above occupy only the first MAXIMUM_CARD
-                            // slots. Each axis takes slot j % MAXIMUM_CARD, so axis MAXIMUM_CARD +
-                            // 1 gets the value from slot 1. For j below MAXIMUM_CARD this copies a
-                            // slot onto itself.
-                            Latch_AxisCounterNo[j] = Latch_AxisCounterNo[j % MAXIMUM_CARD];
-                            Latch_CntMode[j] = Latch_CntMode[j % MAXIMUM_CARD];
-                            Latch_CntDir[j] = Latch_CntDir[j % MAXIMUM_CARD];
+                            // slots. Each axis takes the slot of its own card, j / 4. The loop runs
+                            // downwards so each card slot is read before it is overwritten.
+                            Latch_AxisCounterNo[j] = Latch_AxisCounterNo[j / 4];
+                            Latch_CntMode[j] = Latch_CntMode[j / 4];
+                            Latch_CntDir[j] = Latch_CntDir[j / 4];
                         }
                     }
                     else
