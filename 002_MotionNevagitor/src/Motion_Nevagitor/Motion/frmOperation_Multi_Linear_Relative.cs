@@ -8,6 +8,7 @@ namespace Motion_Nevagitor.Motion
     public partial class frmOperation_Multi_Linear_Relative : System.Windows.Forms.Form
     {
         private int RepeatDir;
+        private int[] RepeatDir_card = new int[16];
         private int OnShowForm;
         private const int Rep_EMG_STOP = 8;
 
@@ -155,8 +156,7 @@ namespace Motion_Nevagitor.Motion
 
         private void chk_svacc_CheckedChanged(object sender, EventArgs e)
         {
-            // Move_list chooses the S-curve or T-curve call from this checkbox, not from the
-            // stored flag.
+            // Move_list chooses the S-curve or T-curve call from this stored flag.
             if (chk_svacc.Checked == true)
             {
                 Global.Linear_R_ChkSCurve[Global.giSelectCard] = 1;
@@ -203,7 +203,7 @@ namespace Motion_Nevagitor.Motion
             {
                 // RepeatDir 0 makes state 1 issue a goA leg first. The sequence starts on the
                 // timer's next tick.
-                RepeatDir = 0;
+                RepeatDir_card[Global.giSelectCard] = 0;
                 RepGo[Global.giSelectCard * 4] = 1;
             }
             else
@@ -224,7 +224,7 @@ namespace Motion_Nevagitor.Motion
             int ii = 0;
             for (int i = 0; i < 4; i += 1)
             {
-                if (chk_run_arr[i].Checked == true)
+                if (Global.Linear_R_ChkSelect[CardNo * 4 + i] == 1)
                 {
                     // Checked axis numbers are packed in ascending order. With boxes 1 and 3
                     // checked the array is {1, 3, 0, 0} and ii is 2, which gives a two-axis line
@@ -235,14 +235,14 @@ namespace Motion_Nevagitor.Motion
             }
             // ---  2012/03/05 debug end  --- //        
 
-            RptDelay_time[CardNo] = (int.Parse(TB_rpt_delay.Text) + 1);   //for Multi_Linear repeat run
+            RptDelay_time[CardNo] = (Global.Linear_R_Repeat_time[CardNo] + 1);   //for Multi_Linear repeat run
             // Dir 1 (goA) moves each axis by +distance, and any other Dir moves it by -distance.
             int Dir_num;
             if (Dir == 1)
             {
                 Dir_num = 1;
                 // Records the direction just issued so the repeat timer sends the next leg the
-                // other way. RepeatDir is a single field for all cards.
+                // other way. The repeat timer keeps a copy of RepeatDir for each card.
                 RepeatDir = 1;
             }
             else
@@ -250,7 +250,7 @@ namespace Motion_Nevagitor.Motion
                 Dir_num = -1;
                 RepeatDir = 0;
             }
-            if (chk_svacc.Checked == true) //s curve
+            if (Global.Linear_R_ChkSCurve[CardNo] == 1) //s curve
             {
                 switch (ii)
                 {
@@ -338,7 +338,7 @@ namespace Motion_Nevagitor.Motion
             if (chk_rpt.Checked == true) //for Multi_Linear repeat run
             {
                 // RepeatDir 1 makes state 1 issue a goB leg first.
-                RepeatDir = 1;  //goB
+                RepeatDir_card[Global.giSelectCard] = 1;  //goB
                 RepGo[Global.giSelectCard * 4] = 1;
             }
             else
@@ -357,6 +357,8 @@ namespace Motion_Nevagitor.Motion
             {
                 Global.Linear_R_Repeat[Global.giSelectCard] = 0;
                 btn_rep_stop.Enabled = false;
+                RepGo[Global.giSelectCard * 4] = 0;
+                RepStatus[Global.giSelectCard * 4] = 0;
             }
         }
 
@@ -374,6 +376,7 @@ namespace Motion_Nevagitor.Motion
                 // Cards with repeat off are skipped and keep their state values.
                 if (Global.Linear_R_Repeat[cardno] == 1)
                 {
+                    RepeatDir = RepeatDir_card[cardno];
                     // Repeat sequence for each card: 0 waits for RepGo, 1 issues the first leg, 2
                     // waits for motion done, 3 pauses, 4 issues the opposite leg, 5 waits again, 6
                     // pauses and loops back to 1, 7 resets after a repeat stop, and Rep_EMG_STOP
@@ -520,6 +523,7 @@ namespace Motion_Nevagitor.Motion
                             RepeatDir = 0;
                             break;
                     }
+                    RepeatDir_card[cardno] = RepeatDir;
                 }
             }
 
