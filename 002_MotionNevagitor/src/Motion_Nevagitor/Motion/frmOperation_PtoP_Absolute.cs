@@ -1102,8 +1102,8 @@ namespace Motion_Nevagitor.Motion
         {
             CheckBox b = sender as CheckBox;
             int i = System.Convert.ToInt16(b.Tag);
-            // The S-curve flag is stored per card and axis. Move_list reads the checkbox itself,
-            // not this flag, when it picks the profile.
+            // The S-curve flag is stored per card and axis. Move_list reads this flag when it
+            // picks the profile.
             if (chk_svacc_arr[i].Checked)
             {
                 Global.PtoP_A_ChkSCurve[i + Global.giSelectCard * 4] = 1;
@@ -1158,10 +1158,10 @@ namespace Motion_Nevagitor.Motion
         /// </summary>
         void Move_list(ushort CardNo, ushort AxisNo, double pos)
         {
-            // Reads the delay box text for the card on screen, not PtoP_A_Repeat_time. The +1
+            // Reads CardNo's stored PtoP_A_Repeat_time, not the delay box text. The +1
             // makes the countdown last the entered number of ticks even when the entry is 0. For
             // example, 5 gives 6, which reaches 0 after six ticks in state 3 or 6.
-            RptDelay_time[CardNo * 4 + AxisNo] = Int32.Parse(TB_rpt_delay.Text) + 1;
+            RptDelay_time[CardNo * 4 + AxisNo] = Global.PtoP_A_Repeat_time[CardNo * 4] + 1;
             double pos2 = 0;
             if (pos == 1)
             {
@@ -1173,12 +1173,12 @@ namespace Motion_Nevagitor.Motion
                 pos2 = Global.PtoP_A_Para[CardNo * 32 + 8 * AxisNo + 1];//position
                 Global.RepeatDir[CardNo * 4 + AxisNo] = 0;
             }
-            // The sync option and the S-curve checkbox are read from the controls on screen, so
-            // they describe the displayed card. The numbers come from CardNo's slots.
+            // The sync option is read from the control on screen, so it describes the displayed
+            // card. The S-curve flag and the numbers come from CardNo's slots.
             if(chk_sync_m114gl.Checked){
                 // S-curve moves pass all 8 fields, and trapezoidal moves pass fields 0 to 5 only.
                 // TB_SHOW gets the text of the same call that was just made.
-                if (chk_svacc_arr[AxisNo].Checked)
+                if (Global.PtoP_A_ChkSCurve[CardNo * 4 + AxisNo] == 1)
                 {
                     
                     PCI_M114GL.CPCI_M114GL.CS_M114GL_sync_start_sa_move(CardNo, AxisNo,
@@ -1217,7 +1217,7 @@ namespace Motion_Nevagitor.Motion
             }
             else
             {
-                if (chk_svacc_arr[AxisNo].Checked)
+                if (Global.PtoP_A_ChkSCurve[CardNo * 4 + AxisNo] == 1)
                 {
                     ZendaVex.ZendaVex_code.dalreto_start_sa_move(CardNo, AxisNo,
                         pos2,
@@ -1425,8 +1425,8 @@ namespace Motion_Nevagitor.Motion
         {
             CheckBox b = sender as CheckBox;
             int i = System.Convert.ToUInt16(b.Tag);
-            // Turning repeat off disables the repeat-stop button. timer1 then skips this axis,
-            // whatever state it was in.
+            // Turning repeat off disables the repeat-stop button and returns the repeat state to
+            // idle. timer1 then skips this axis.
             if (chk_rpt_arr[i].Checked)
             {
                 Global.PtoP_A_Repeat[Global.giSelectCard * 4 + i] = 1;
@@ -1436,6 +1436,8 @@ namespace Motion_Nevagitor.Motion
             {
                 btn_rep_stop_arr[i].Enabled = false;
                 Global.PtoP_A_Repeat[Global.giSelectCard * 4 + i] = 0;
+                RepGo[Global.giSelectCard * 4 + i] = 0;
+                RepStatus[Global.giSelectCard * 4 + i] = 0;
             }
         }
 
