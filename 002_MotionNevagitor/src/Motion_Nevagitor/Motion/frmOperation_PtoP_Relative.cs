@@ -269,9 +269,8 @@ namespace Motion_Nevagitor.Motion
             Global.RepeatDir[CardNo*4 + AxisNo] = Dir;
             // The pause is reloaded on every move and counted down once per timer tick. The +1
             // makes a delay of N last N+1 ticks; e.g. 5 gives 6 ticks, about 600 ms at the timer's
-            // default 100 ms interval. The box is read at call time, so it must hold an integer,
-            // and cycles on every card use the delay shown now.
-            RptDelay_time[CardNo*4 + AxisNo] = Int32.Parse(TB_rpt_delay.Text) + 1;
+            // default 100 ms interval. Each card uses the delay stored for it.
+            RptDelay_time[CardNo*4 + AxisNo] = Global.PtoP_R_Repeat_time[4*CardNo] + 1;
 
             int Dir_value = 0;
             if (Dir == 1)
@@ -283,14 +282,13 @@ namespace Motion_Nevagitor.Motion
                 Dir_value = -1;
             }
 
-            // The sync and S-curve choices come from the checkboxes on screen, not from the stored
-            // per-card flags. Timer-driven moves on another card therefore follow what the
-            // selected card shows for that axis index.
+            // The sync choice comes from the checkbox on screen, and the S-curve choice from
+            // CardNo's stored flag.
             if (chk_sync_m114gl.Checked)
             {
                 // The S-curve calls also send the two values at offsets 5 and 6; the trapezoid
                 // calls take only offsets 0 to 4.
-                if (chk_svacc_arr[AxisNo].Checked)
+                if (Global.PtoP_R_ChkSCurve[CardNo*4 + AxisNo] == 1)
                 {
                     CPCI_M114GL.CS_M114GL_sync_start_sr_move(CardNo, AxisNo,
                                                              Dir_value*
@@ -367,7 +365,7 @@ namespace Motion_Nevagitor.Motion
             }
             else
             {
-                if (chk_svacc_arr[AxisNo].Checked)
+                if (Global.PtoP_R_ChkSCurve[CardNo*4 + AxisNo] == 1)
                 {
                     ZendaVex_code.dalreto_start_sr_move(CardNo, AxisNo,
                                                          Dir_value*
@@ -629,6 +627,8 @@ namespace Motion_Nevagitor.Motion
             {
                 btn_rep_stop_arr[AxisNo].Enabled = false;
                 Global.PtoP_R_Repeat[Global.giSelectCard*4 + AxisNo] = 0;
+                RepGo[Global.giSelectCard*4 + AxisNo] = 0;
+                RepStatus[Global.giSelectCard*4 + AxisNo] = 0;
             }
         }
 
