@@ -168,11 +168,14 @@ namespace Motion_Nevagitor.Option
 
         private void RB_ipt_CheckedChanged(object sender, EventArgs e)
         {
-            // This also runs for the cleared button and during showform. Only the axis at
-            // giSelectAxis on this card gets the input mode, while the mode is stored per card.
+            // This also runs for the cleared button and during showform. All four axes on this
+            // card get the input mode, which is stored per card.
             int itemp = Convert.ToInt16(((RadioButton)sender).Tag);
             Global.Hw_pulseriptmode[Global.giSelectCard] = (ushort)itemp;
-            M114g.CM114g.CS_m114g_set_pulser_iptmode((short)(Global.giSelectCard * 4 + Global.giSelectAxis), (short)itemp, 0);
+            for (int i = 0; i < 4; i++)
+            {
+                M114g.CM114g.CS_m114g_set_pulser_iptmode((short)(Global.giSelectCard * 4 + i), (short)itemp, 0);
+            }
         }
 
         private void timer1_Tick(object sender, EventArgs e)
