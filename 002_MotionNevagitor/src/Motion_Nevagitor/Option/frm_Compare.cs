@@ -524,7 +524,7 @@ namespace Motion_Nevagitor.Option
 				Global.Compare_auto_CntMode[Global.giSelectCard * 4 + Global.giSelectAxis], 
 				Global.Compare_auto_CntDir[Global.giSelectCard * 4 + Global.giSelectAxis]);
 
-			PCI_M114GL.CPCI_M114GL.CS_M114GL_start_auto_trigger(Global.giSelectCard, Global.giSelectAxis, 0);
+			PCI_M114GL.CPCI_M114GL.CS_M114GL_start_auto_trigger(Global.giSelectCard, Global.Compare_auto_ComparatorNo[Global.giSelectCard * 4 + Global.giSelectAxis], 0);
 			// The comparator number chosen in CMB_ComparatorNo is passed in the second argument,
 			// where the single trigger path passes the axis.
 			PCI_M114GL.CPCI_M114GL.CS_M114GL_set_trigger_pulsewidth(
