@@ -682,6 +682,7 @@ namespace Motion_Nevagitor
         {
             Global.giInt_count[Convert.ToUInt16(((Button) sender).Tag) + (Global.giSelectCard * 4)] = 0;
             Global.giEvent_int_factor[Convert.ToUInt16(((Button) sender).Tag) + (Global.giSelectCard * 4)] = 0;
+            Global.m314_giEvent_int_factor[Convert.ToUInt16(((Button) sender).Tag) + (Global.giSelectCard * 4)] = 0;
             Global.giError_int_factor[Convert.ToUInt16(((Button) sender).Tag) + (Global.giSelectCard * 4)] = 0;
         }
 
