@@ -126,4 +126,57 @@ public class MotionFormTests
             Assert.Equal("0", Card.Get<TextBox>(display, "TB_Vel0").Text);
         }
     }
+    // With the repeat delay box cleared, a go still moves on each form that repeats.
+    [Fact]
+    public void Go_moves_with_the_delay_box_cleared()
+    {
+        using (var form = Card.Open<frmOperation_PtoP_Relative>(Global.m114g_select))
+        {
+            Card.Answer(() => Card.Set(form, "TB_rpt_delay", ""));
+            Card.Set(form, "TB_dist0", 1000);
+            Card.Set(form, "TB_max_vel0", 100000);
+            Card.Click(form, "btn_goA_0");
+            Card.WaitDone();
+            Assert.Equal(1000, Card.Command(0));
+        }
+        using (var form = Card.Open<frmOperation_PtoP_Absolute>(Global.m114g_select))
+        {
+            Card.Answer(() => Card.Set(form, "TB_rpt_delay", ""));
+            Card.Set(form, "TB_distA_0", 500);
+            Card.Set(form, "TB_max_vel0", 100000);
+            Card.Click(form, "btn_goA_0");
+            Card.WaitDone();
+            Assert.Equal(500, Card.Command(0));
+        }
+        using (var form = Card.Open<frmOperation_Multi_Linear_Relative>(Global.m114g_select))
+        {
+            Card.Answer(() => Card.Set(form, "TB_rpt_delay", ""));
+            Card.Get<CheckBox>(form, "chk_run0").Checked = true;
+            Card.Set(form, "TB_dist_0", 300);
+            Card.Set(form, "TB_max_vel", 100000);
+            Card.Click(form, "btn_goA");
+            Card.WaitDone();
+            Assert.Equal(300, Card.Command(0));
+        }
+    }
+
+    // A repeat go cancelled by unticking repeat does not start when repeat is ticked again.
+    [Fact]
+    public void Repeat_ticked_again_waits_for_go()
+    {
+        using (var form = Card.Open<frmOperation_PtoP_Absolute>(Global.m114g_select))
+        {
+            Card.Set(form, "TB_distA_0", 500);
+            Card.Set(form, "TB_max_vel0", 100000);
+            var repeat = Card.Get<CheckBox>(form, "chk_rpt0");
+            repeat.Checked = true;
+            Card.Click(form, "btn_goA_0");
+            repeat.Checked = false;
+            repeat.Checked = true;
+            Card.Pump(300);
+            repeat.Checked = false;
+
+            Assert.Equal(0, Card.Command(0));
+        }
+    }
 }

@@ -97,6 +97,22 @@ public class OptionFormTests
         }
     }
 
+    // Table mode with the end less than one interval after the start is set without a table.
+    [Fact]
+    public void Compare_table_shorter_than_one_interval_is_set()
+    {
+        using (var form = Card.Open<frm_Compare_314>(Global.m314_select))
+        {
+            var mode = Card.Get<ComboBox>(form, "CB_sel_count");
+            mode.SelectedIndex = 1;
+            Card.Set(form, "TB_StartPos", 0);
+            Card.Set(form, "TB_End_pos", 50);
+            Card.Set(form, "TB_Interval", 100);
+            Card.Click(form, "BTN_set");
+            mode.SelectedIndex = 0;
+        }
+    }
+
     // A16: with position X against position Y chosen, a line move adds points up to its end.
     [Fact]
     public void Trajectory_adds_points_while_axes_move()
