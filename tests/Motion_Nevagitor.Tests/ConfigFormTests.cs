@@ -5,7 +5,7 @@ using ZendaVex;
 
 public class ConfigFormTests
 {
-    // A3: the pulse output mode chosen is kept for the axis and sent to the card (the driver
+    // The pulse output mode chosen is kept for the axis and sent to the card (the driver
     // has no call that reads it back, so the call shown is checked).
     [Fact]
     public void Pulse_output_mode_chosen_is_sent()
@@ -19,7 +19,7 @@ public class ConfigFormTests
         }
     }
 
-    // A4: servo on reaches the card, whose I/O status then shows it.
+    // Servo on reaches the card, whose I/O status then shows it.
     [Fact]
     public void Servo_on_reaches_the_card()
     {
@@ -36,7 +36,7 @@ public class ConfigFormTests
         }
     }
 
-    // A5: with interrupts enabled and the end-of-motion factor of axis 3 ticked, a move end is
+    // With interrupts enabled and the end-of-motion factor of axis 3 ticked, a move end is
     // counted; cancelling disables them and clears the counts.
     [Theory]
     [InlineData(Global.m114g_select)]

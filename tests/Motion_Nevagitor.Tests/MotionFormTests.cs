@@ -6,7 +6,7 @@ using Xunit;
 
 public class MotionFormTests
 {
-    // A6: an absolute move of axis 2 ends at the position typed for it.
+    // An absolute move of axis 2 ends at the position typed for it.
     [Fact]
     public void Absolute_move_ends_at_its_position()
     {
@@ -22,7 +22,7 @@ public class MotionFormTests
         }
     }
 
-    // A7: a relative move of 1000 on axis 0 ends at 1000, with each card type's driver.
+    // A relative move of 1000 on axis 0 ends at 1000, with each card type's driver.
     [Theory]
     [InlineData(Global.m114g_select)]
     [InlineData(Global.m114gl_select)]
@@ -41,7 +41,7 @@ public class MotionFormTests
         }
     }
 
-    // A8: a line of the four axes to absolute points ends with every axis at its point.
+    // A line of the four axes to absolute points ends with every axis at its point.
     [Fact]
     public void Absolute_line_ends_at_its_points()
     {
@@ -61,7 +61,7 @@ public class MotionFormTests
         }
     }
 
-    // A9: a relative line of axes 0, 1 and 3 moves those axes by their distances only.
+    // A relative line of axes 0, 1 and 3 moves those axes by their distances only.
     [Fact]
     public void Relative_line_moves_the_chosen_axes()
     {
@@ -81,7 +81,7 @@ public class MotionFormTests
         }
     }
 
-    // A10: a half circle of axes 0 and 1 around (500, 0) to (1000, 0), axis 2 rising 300, ends
+    // A half circle of axes 0 and 1 around (500, 0) to (1000, 0), axis 2 rising 300, ends
     // at its end point.
     [Theory]
     [InlineData(Global.m114g_select)]
@@ -101,7 +101,7 @@ public class MotionFormTests
         }
     }
 
-    // A11: a continuous move shows a speed and a rising position on the status display until
+    // A continuous move shows a speed and a rising position on the status display until
     // Stop.
     [Fact]
     public void Continuous_move_runs_until_stop()

@@ -10,7 +10,7 @@ using ZendaVex;
 
 public class OptionFormTests
 {
-    // A12: a TTL output switched on reads back on the TTL input lamp.
+    // A TTL output switched on reads back on the TTL input lamp.
     [Fact]
     public void Ttl_output_reads_back_as_input()
     {
@@ -26,7 +26,7 @@ public class OptionFormTests
         }
     }
 
-    // A13: with no hand panel switch set, JOG keeps the axis picked on the form while the
+    // With no hand panel switch set, JOG keeps the axis picked on the form while the
     // form's timer reads the panel.
     [Fact]
     public void Jog_keeps_the_axis_picked_on_the_form()
@@ -41,7 +41,7 @@ public class OptionFormTests
         }
     }
 
-    // A14: with the software limit enabled a move stops at the limit.
+    // With the software limit enabled a move stops at the limit.
     [Fact]
     public void Move_stops_at_enabled_software_limit()
     {
@@ -58,7 +58,7 @@ public class OptionFormTests
         }
     }
 
-    // A15: an automatic trigger every 100 from 100, five times, counts five passes of a move
+    // An automatic trigger every 100 from 100, five times, counts five passes of a move
     // of 1000.
     [Fact]
     public void Auto_trigger_counts_passes()
@@ -79,7 +79,7 @@ public class OptionFormTests
         }
     }
 
-    // A15 (M314): position compare from 100 to 500 every 100 counts five passes.
+    // Position compare from 100 to 500 every 100 counts five passes.
     [Fact]
     public void Position_compare_counts_passes()
     {
@@ -113,7 +113,7 @@ public class OptionFormTests
         }
     }
 
-    // A16: with position X against position Y chosen, a line move adds points up to its end.
+    // With position X against position Y chosen, a line move adds points up to its end.
     [Fact]
     public void Trajectory_adds_points_while_axes_move()
     {

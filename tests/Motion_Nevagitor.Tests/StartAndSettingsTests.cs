@@ -6,7 +6,7 @@ using Xunit;
 
 public class StartAndSettingsTests
 {
-    // A1: the card type comes from the settings and the installed cards are listed.
+    // The card type comes from the settings and the installed cards are listed.
     [Theory]
     [InlineData(Global.m114g_select)]
     [InlineData(Global.m114gl_select)]
@@ -21,7 +21,7 @@ public class StartAndSettingsTests
         Assert.Equal(0, Global.giSelectCard);
     }
 
-    // A20 and A21: what save_config writes, load_config reads back.
+    // What save_config writes, load_config reads back.
     [Theory]
     [InlineData(Global.m114gl_select, ".114GLini")]
     [InlineData(Global.m114gl_select, ".cfg")]

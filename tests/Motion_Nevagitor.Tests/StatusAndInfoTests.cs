@@ -7,7 +7,7 @@ using ZendaVex;
 
 public class StatusAndInfoTests
 {
-    // A2: the status display shows command and position after a move; Reset zeroes them.
+    // The status display shows command and position after a move; Reset zeroes them.
     [Fact]
     public void Status_display_shows_a_move_and_reset_zeroes_it()
     {
@@ -28,7 +28,7 @@ public class StatusAndInfoTests
         }
     }
 
-    // A18: card information shows the version of the card of the chosen tab.
+    // Card information shows the version of the card of the chosen tab.
     [Fact]
     public void Card_information_shows_each_cards_version()
     {
@@ -44,7 +44,7 @@ public class StatusAndInfoTests
         }
     }
 
-    // A19: the serial number is shown from the card; a wrong key password is refused and the
+    // The serial number is shown from the card; a wrong key password is refused and the
     // key settings stay hidden.
     [Fact]
     public void Serial_is_shown_and_a_wrong_key_password_is_refused()

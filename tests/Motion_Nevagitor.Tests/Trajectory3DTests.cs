@@ -10,7 +10,7 @@ using Xunit;
 
 public class Trajectory3DTests
 {
-    // A17: a linear move of axes 0-2 adds points to the 3D view, and Reset clears them.
+    // A linear move of axes 0-2 adds points to the 3D view, and Reset clears them.
     [Fact]
     public void Move_adds_points_and_reset_clears_them()
     {

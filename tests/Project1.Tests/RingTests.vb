@@ -56,7 +56,7 @@ Public Class RingTests
 		Return Text
 	End Function
 
-	<Fact> Public Sub B1_Initial_without_a_card_says_so()
+	<Fact> Public Sub Initial_without_a_card_says_so()
 		Dim Cards As String = Environment.GetEnvironmentVariable("CARD_STUB_CARDS")
 		Environment.SetEnvironmentVariable("CARD_STUB_CARDS", "0")
 		Dim f As New PCI_M114G_M2X4
@@ -66,11 +66,11 @@ Public Class RingTests
 		Assert.Equal("No PCIM114G Card!!!", Text)
 	End Sub
 
-	<Fact> Public Sub B1_Initial_opens_the_ring_and_its_slave()
+	<Fact> Public Sub Initial_opens_the_ring_and_its_slave()
 		Assert.Equal({"0"}, Opened().cmbIP.Items.Cast(Of String)())
 	End Sub
 
-	<Fact> Public Sub B2_Device_table_lists_the_slave_IPs_of_the_setting()
+	<Fact> Public Sub Device_table_lists_the_slave_IPs_of_the_setting()
 		Environment.SetEnvironmentVariable("CARD_STUB_RING_IPS", "5,40")
 		Dim f As PCI_M114G_M2X4 = Opened()
 		Environment.SetEnvironmentVariable("CARD_STUB_RING_IPS", Nothing)
@@ -78,14 +78,14 @@ Public Class RingTests
 		Assert.Equal("5", f.cmbIP.Text)
 	End Sub
 
-	<Fact> Public Sub B3_Watchdog_shows_the_ring_connected()
+	<Fact> Public Sub Watchdog_shows_the_ring_connected()
 		Dim f As PCI_M114G_M2X4 = Opened()
 		f.ButWatchDog.PerformClick()
 		WaitFor(Function() f.LabelComStatus.Text = "Ring Connected")
 		Assert.Equal("Ring Connected", f.LabelComStatus.Text)
 	End Sub
 
-	<Fact> Public Sub B4_Initial_mode_starts_the_live_status()
+	<Fact> Public Sub Initial_mode_starts_the_live_status()
 		Dim f As PCI_M114G_M2X4 = Opened()
 		f.BUTInitialMode.PerformClick()
 		WaitFor(Function() f.lblSpd.Text <> "")
@@ -93,7 +93,7 @@ Public Class RingTests
 		Assert.NotEqual("", f.lblMotionSts.Text)
 	End Sub
 
-	<Fact> Public Sub B5_Set_axis_clears_the_counters()
+	<Fact> Public Sub Set_axis_clears_the_counters()
 		Dim f As PCI_M114G_M2X4 = Ready()
 		Move(f, "3000", f.cmdRight, "3000")
 		f.BUTSetAxis.PerformClick()
@@ -101,14 +101,14 @@ Public Class RingTests
 		Assert.Equal("0", f.lblPos.Text)
 	End Sub
 
-	<Fact> Public Sub B6_Moves_are_relative()
+	<Fact> Public Sub Moves_are_relative()
 		Dim f As PCI_M114G_M2X4 = Ready()
 		Move(f, "12000", f.cmdRight, "12000")
 		Move(f, "2000", f.cmdLeft, "10000")
 		Assert.Equal("10000", f.lblCmd.Text)
 	End Sub
 
-	<Fact> Public Sub B6_Stop_ends_the_move_before_its_end()
+	<Fact> Public Sub Stop_ends_the_move_before_its_end()
 		Dim f As PCI_M114G_M2X4 = Ready()
 		f.txtMaxVel.Text = "5000"
 		f.cmdRight.PerformClick()
@@ -118,7 +118,7 @@ Public Class RingTests
 		Assert.InRange(CInt(f.lblPos.Text), 1000, 11999)
 	End Sub
 
-	<Fact> Public Sub B7_Reset_clears_the_counters()
+	<Fact> Public Sub Reset_clears_the_counters()
 		Dim f As PCI_M114G_M2X4 = Ready()
 		Move(f, "12000", f.cmdRight, "12000")
 		f.BUTReset.PerformClick()
@@ -126,7 +126,7 @@ Public Class RingTests
 		Assert.Equal({"0", "0", "0"}, {f.lblCmd.Text, f.lblPos.Text, f.lblErr.Text})
 	End Sub
 
-	<Fact> Public Sub B8_Latch_FIFO_holds_one_entry_per_move_end()
+	<Fact> Public Sub Latch_FIFO_holds_one_entry_per_move_end()
 		Dim f As PCI_M114G_M2X4 = Ready()
 		f.BUTSetLatchFIFO.PerformClick()
 		Move(f, "12000", f.cmdRight, "12000")
