@@ -893,11 +893,12 @@ public partial class Global
                         for (int j = 47; j >= 0; j--)
                         {
                             // The latch values read above occupy only the first MAXIMUM_CARD
-                            // slots. Each axis takes the slot of its own card, j / 4. The loop runs
-                            // downwards so each card slot is read before it is overwritten.
-                            Latch_AxisCounterNo[j] = Latch_AxisCounterNo[j / 4];
-                            Latch_CntMode[j] = Latch_CntMode[j / 4];
-                            Latch_CntDir[j] = Latch_CntDir[j / 4];
+                            // slots. Each axis takes the slot of its own card, j / AxisNumber.
+                            // The loop runs downwards so each card slot is read before it is
+                            // overwritten.
+                            Latch_AxisCounterNo[j] = Latch_AxisCounterNo[j / AxisNumber];
+                            Latch_CntMode[j] = Latch_CntMode[j / AxisNumber];
+                            Latch_CntDir[j] = Latch_CntDir[j / AxisNumber];
                         }
                     }
                     else
