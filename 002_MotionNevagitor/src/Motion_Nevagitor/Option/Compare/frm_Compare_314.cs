@@ -82,7 +82,7 @@ namespace Motion_Nevagitor.Option.Compare
                 // Integer division truncates. For example, start 0, end 1000 and interval 300 give
                 // count 3, so the table holds 0, 300 and 600. If interval is zero or end is below
                 // start plus interval, the count is 0 and no table is loaded.
-                int count = ((int)Global.m314_Compare_interval[(int)Global.giSelectCard] == 0) ? 0 : Math.Max(0, (Global.m314_Compare_end[(int)Global.giSelectCard] - Global.m314_Compare_start[(int)Global.giSelectCard]) / ((int)Global.m314_Compare_interval[(int)Global.giSelectCard]));
+                int count = (Global.m314_Compare_interval[(int)Global.giSelectCard] == 0) ? 0 : Math.Max(0, (Global.m314_Compare_end[(int)Global.giSelectCard] - Global.m314_Compare_start[(int)Global.giSelectCard]) / ((int)Global.m314_Compare_interval[(int)Global.giSelectCard]));
                 int[] Pos = new int[count];
                 for (int i = 0; i < count; i++)
                 {
@@ -97,7 +97,7 @@ namespace Motion_Nevagitor.Option.Compare
             {
                 // Same point count as table mode, passed as the count argument after the start
                 // position and interval.
-                uint i = ((int)Global.m314_Compare_interval[(int)Global.giSelectCard] == 0) ? 0u : (uint)Math.Max(0, (Global.m314_Compare_end[(int)Global.giSelectCard] - Global.m314_Compare_start[(int)Global.giSelectCard]) / ((int)Global.m314_Compare_interval[(int)Global.giSelectCard]));
+                uint i = (Global.m314_Compare_interval[(int)Global.giSelectCard] == 0) ? 0u : (uint)Math.Max(0, (Global.m314_Compare_end[(int)Global.giSelectCard] - Global.m314_Compare_start[(int)Global.giSelectCard]) / ((int)Global.m314_Compare_interval[(int)Global.giSelectCard]));
                 PCI_M314.CPCI_M314.CS_m314_position_cmp_high_speed(Global.giSelectCard, Global.m314_Compare_channel[(int)Global.giSelectCard], Global.m314_Compare_start[(int)Global.giSelectCard], 0, Global.m314_Compare_interval[(int)Global.giSelectCard], i);
             }
             else if (this.CB_sel_count.SelectedIndex == 3)
