@@ -7,8 +7,7 @@ namespace Motion_Nevagitor.Motion
 
     public partial class frmOperation_Multi_Linear_Relative : System.Windows.Forms.Form
     {
-        private int RepeatDir;
-        private int[] RepeatDir_card = new int[16];
+        private int[] RepeatDir = new int[16];
         private int OnShowForm;
         private const int Rep_EMG_STOP = 8;
 
@@ -203,7 +202,7 @@ namespace Motion_Nevagitor.Motion
             {
                 // RepeatDir 0 makes state 1 issue a goA leg first. The sequence starts on the
                 // timer's next tick.
-                RepeatDir_card[Global.giSelectCard] = 0;
+                RepeatDir[Global.giSelectCard] = 0;
                 RepGo[Global.giSelectCard * 4] = 1;
             }
             else
@@ -242,13 +241,13 @@ namespace Motion_Nevagitor.Motion
             {
                 Dir_num = 1;
                 // Records the direction just issued so the repeat timer sends the next leg the
-                // other way. The repeat timer keeps a copy of RepeatDir for each card.
-                RepeatDir = 1;
+                // other way. RepeatDir holds one direction for each card.
+                RepeatDir[CardNo] = 1;
             }
             else
             {
                 Dir_num = -1;
-                RepeatDir = 0;
+                RepeatDir[CardNo] = 0;
             }
             if (Global.Linear_R_ChkSCurve[CardNo] == 1) //s curve
             {
@@ -338,7 +337,7 @@ namespace Motion_Nevagitor.Motion
             if (chk_rpt.Checked == true) //for Multi_Linear repeat run
             {
                 // RepeatDir 1 makes state 1 issue a goB leg first.
-                RepeatDir_card[Global.giSelectCard] = 1;  //goB
+                RepeatDir[Global.giSelectCard] = 1;  //goB
                 RepGo[Global.giSelectCard * 4] = 1;
             }
             else
@@ -376,7 +375,6 @@ namespace Motion_Nevagitor.Motion
                 // Cards with repeat off are skipped and keep their state values.
                 if (Global.Linear_R_Repeat[cardno] == 1)
                 {
-                    RepeatDir = RepeatDir_card[cardno];
                     // Repeat sequence for each card: 0 waits for RepGo, 1 issues the first leg, 2
                     // waits for motion done, 3 pauses, 4 issues the opposite leg, 5 waits again, 6
                     // pauses and loops back to 1, 7 resets after a repeat stop, and Rep_EMG_STOP
@@ -391,7 +389,7 @@ namespace Motion_Nevagitor.Motion
                             // The previous Move_list call set RepeatDir, so each leg runs opposite
                             // to the one before. After a goA leg (Dir 1) it holds 1, and the next
                             // leg is goB.
-                            if (RepeatDir == 1)
+                            if (RepeatDir[cardno] == 1)
                                 Move_list(cardno, 0);   //goB
                             else
                                 Move_list(cardno, 1);   //goA
@@ -444,7 +442,7 @@ namespace Motion_Nevagitor.Motion
                             RepStatus[cardno * 4] = (System.UInt16)(RepStatus[cardno * 4] + 1);
                             break;
                         case 4:
-                            if (RepeatDir == 1)
+                            if (RepeatDir[cardno] == 1)
                                 Move_list(cardno, 0);
                             else
                                 Move_list(cardno, 1);
@@ -502,7 +500,7 @@ namespace Motion_Nevagitor.Motion
                             RepStop[cardno * 4] = 0;
                             RepGo[cardno * 4] = 0;
                             RepStatus[cardno * 4] = 0;
-                            RepeatDir = 0;
+                            RepeatDir[cardno] = 0;
                             break;
                         // Also reached from btn_stop. Clearing RepGo returns the card to idle
                         // instead of starting a new run.
@@ -520,10 +518,9 @@ namespace Motion_Nevagitor.Motion
                             //-- Better Task  2012/5/18 (E) --//                        
                             RepGo[cardno * 4] = 0;
                             RepStatus[cardno * 4] = 0;
-                            RepeatDir = 0;
+                            RepeatDir[cardno] = 0;
                             break;
                     }
-                    RepeatDir_card[cardno] = RepeatDir;
                 }
             }
 
