@@ -71,6 +71,10 @@ namespace Motion_Nevagitor.Option.Compare
             // back on only after the selected mode has been loaded.
             PCI_M314.CPCI_M314.CS_m314_set_trigger_enable(Global.giSelectCard, Global.m314_Compare_channel[(int)Global.giSelectCard], 0);
             PCI_M314.CPCI_M314.CS_m314_set_trigger_src(Global.giSelectCard, Global.m314_Compare_channel[(int)Global.giSelectCard], Global.m314_Compare_source[(int)Global.giSelectCard], Global.m314_Compare_outsel[(int)Global.giSelectCard], Global.m314_Compare_pulsewidth[(int)Global.giSelectCard]);
+            // Point count for the table and high-speed modes. Integer division truncates. For
+            // example, start 0, end 1000 and interval 300 give count 3, so the table holds 0, 300
+            // and 600. If interval is zero or end is below start plus interval, the count is 0.
+            int count = (Global.m314_Compare_interval[(int)Global.giSelectCard] == 0) ? 0 : Math.Max(0, (Global.m314_Compare_end[(int)Global.giSelectCard] - Global.m314_Compare_start[(int)Global.giSelectCard]) / ((int)Global.m314_Compare_interval[(int)Global.giSelectCard]));
             // With no mode selected (index -1), no compare branch runs and only the enable step
             // follows.
             if (this.CB_sel_count.SelectedIndex == 0)
@@ -79,10 +83,7 @@ namespace Motion_Nevagitor.Option.Compare
             }
             else if (this.CB_sel_count.SelectedIndex == 1)
             {
-                // Integer division truncates. For example, start 0, end 1000 and interval 300 give
-                // count 3, so the table holds 0, 300 and 600. If interval is zero or end is below
-                // start plus interval, the count is 0 and no table is loaded.
-                int count = (Global.m314_Compare_interval[(int)Global.giSelectCard] == 0) ? 0 : Math.Max(0, (Global.m314_Compare_end[(int)Global.giSelectCard] - Global.m314_Compare_start[(int)Global.giSelectCard]) / ((int)Global.m314_Compare_interval[(int)Global.giSelectCard]));
+                // With a count of 0 no table is loaded.
                 int[] Pos = new int[count];
                 for (int i = 0; i < count; i++)
                 {
@@ -97,8 +98,7 @@ namespace Motion_Nevagitor.Option.Compare
             {
                 // Same point count as table mode, passed as the count argument after the start
                 // position and interval.
-                uint i = (Global.m314_Compare_interval[(int)Global.giSelectCard] == 0) ? 0u : (uint)Math.Max(0, (Global.m314_Compare_end[(int)Global.giSelectCard] - Global.m314_Compare_start[(int)Global.giSelectCard]) / ((int)Global.m314_Compare_interval[(int)Global.giSelectCard]));
-                PCI_M314.CPCI_M314.CS_m314_position_cmp_high_speed(Global.giSelectCard, Global.m314_Compare_channel[(int)Global.giSelectCard], Global.m314_Compare_start[(int)Global.giSelectCard], 0, Global.m314_Compare_interval[(int)Global.giSelectCard], i);
+                PCI_M314.CPCI_M314.CS_m314_position_cmp_high_speed(Global.giSelectCard, Global.m314_Compare_channel[(int)Global.giSelectCard], Global.m314_Compare_start[(int)Global.giSelectCard], 0, Global.m314_Compare_interval[(int)Global.giSelectCard], (uint)count);
             }
             else if (this.CB_sel_count.SelectedIndex == 3)
             {
