@@ -144,10 +144,11 @@ Friend Class PCI_M114G_M2X4
 		If lrtn = 0 Then
 			gbolOpenCard = True
 		Else
-			' Only code 24 shows a message. Any other nonzero code leaves the card closed without
-			' notice.
+			' Code 24 shows a no-card message. Any other nonzero code shows its value.
 			If lrtn = 24 Then
 				Call MsgBox("No PCIM114G Card!!!")
+			Else
+				Call MsgBox("PCIM114G initial failed, code " & CStr(lrtn))
 			End If
 		End If
 		' The ring is opened only after a successful initial. Card 0 is always the one used.
@@ -344,7 +345,7 @@ Friend Class PCI_M114G_M2X4
 		' [01]=10Mhz.
 		' [00]=20HZ
 		'''''''''''''''''''
-		sa.nLength = Len(idx)
+		sa.nLength = Marshal.SizeOf(sa)
 		sa.lpSecurityDescriptor = 0
 		sa.bInheritHandle = 1
 
@@ -430,31 +431,30 @@ Friend Class PCI_M114G_M2X4
 		EdtAxisCounter3.Text = "NULL"
 		EdtLatchCounter3.Text = "NULL"
 
-		' All four k are read, but the results go to the column chosen by CmbLatchInputNo, not to
-		' column k. Later k values add to the same list.
+		' All four k are read, and each result goes to column k.
 		For k = 0 To 3
 			CMNet.B_mnet_m204_get_latch_data_from_buffer(m_SelectedRingNo, m_SelectedAxisIp, k, cntr, buffer_size, Latch_Pst(0))
 			' A zero size leaves that column's "NULL" text and its empty list.
 			If buffer_size > 0 Then
-				If (CmbLatchInputNo.SelectedIndex = 0) Then
+				If (k = 0) Then
 					EdtLatchCounter0.Text = CStr(buffer_size)
 					EdtAxisCounter0.Text = "Encoder Axis" & CStr(cntr)
 					For i = 0 To buffer_size - 1
 						ISTLatchPosition0.Items.Add(CStr(i) & ". " & CStr(Latch_Pst(i)))
 					Next
-				ElseIf (CmbLatchInputNo.SelectedIndex = 1) Then
+				ElseIf (k = 1) Then
 					EdtLatchCounter1.Text = CStr(buffer_size)
 					EdtAxisCounter1.Text = "Encoder Axis" & CStr(cntr)
 					For i = 0 To buffer_size - 1
 						ISTLatchPosition1.Items.Add(CStr(i) & ". " & CStr(Latch_Pst(i)))
 					Next
-				ElseIf (CmbLatchInputNo.SelectedIndex = 2) Then
+				ElseIf (k = 2) Then
 					EdtLatchCounter2.Text = CStr(buffer_size)
 					EdtAxisCounter2.Text = "Encoder Axis" & CStr(cntr)
 					For i = 0 To buffer_size - 1
 						ISTLatchPosition2.Items.Add(CStr(i) & ". " & CStr(Latch_Pst(i)))
 					Next
-				ElseIf (CmbLatchInputNo.SelectedIndex = 3) Then
+				ElseIf (k = 3) Then
 					EdtLatchCounter3.Text = CStr(buffer_size)
 					EdtAxisCounter3.Text = "Encoder Axis" & CStr(cntr)
 					For i = 0 To buffer_size - 1
@@ -499,7 +499,7 @@ Friend Class PCI_M114G_M2X4
 			On Error GoTo Errjmp
 			OpenFileDialog1.Filter = "Config File(*.cfg)|*.cfg|All Files(*.*)|*.*"
 			OpenFileDialog1.DefaultExt = "cfg"
-			OpenFileDialog1.ShowDialog()
+			If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
 			path_axis_config = OpenFileDialog1.FileName
 			lrtn = CMNet.B_mnet_m204_load_motion_file(ring, m_SelectedAxisIp, path_axis_config)
 			' Leaving here means the reset loop below runs only on the Set Axis Parameters path.
@@ -513,10 +513,9 @@ Errjmp:         Exit Sub
 		For i = 0 To 3
 			lrtn = CMNet.B_mnet_m204_reset_position(ring, m_SelectedAxisIp, i)
 			lrtn = CMNet.B_mnet_m204_reset_command(ring, m_SelectedAxisIp, i)
-			' This runs for i = 0 and 1, but both times it resets the counter chosen in
-			' CmbAxisCounterNo.
+			' This runs for i = 0 and 1 and resets counter i.
 			If i <= 1 Then
-				lrtn = CMNet.B_mnet_m204_set_axis_counter_value(ring, m_SelectedAxisIp, CmbAxisCounterNo.SelectedIndex, 0)
+				lrtn = CMNet.B_mnet_m204_set_axis_counter_value(ring, m_SelectedAxisIp, i, 0)
 			End If
 		Next
 	End Sub
