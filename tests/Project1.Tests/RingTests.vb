@@ -136,4 +136,18 @@ Public Class RingTests
 		Assert.Equal({"0. 12000", "1. 10000"}, f.ISTLatchPosition0.Items.Cast(Of String)())
 		Assert.Equal("Encoder Axis0", f.EdtAxisCounter0.Text)
 	End Sub
+
+	<Fact> Public Sub Latch_buffer_fills_the_column_of_its_input()
+		Dim f As PCI_M114G_M2X4 = Ready()
+		f.cmbAxis.SelectedIndex = 1
+		f.CmbAxisCounterNo.SelectedIndex = 1
+		f.CmbLatchInputNo.SelectedIndex = 1
+		f.BUTSetLatchFIFO.PerformClick()
+		Move(f, "12000", f.cmdRight, "12000")
+		WaitFor(Function() f.Edtlength.Text = "1")
+		f.CmbLatchInputNo.SelectedIndex = 0
+		f.BUTGetLatchBuffer.PerformClick()
+		Assert.Equal({"0. 12000"}, f.ISTLatchPosition1.Items.Cast(Of String)())
+		Assert.Equal({"Encoder Axis1", "NULL"}, {f.EdtAxisCounter1.Text, f.EdtAxisCounter0.Text})
+	End Sub
 End Class
