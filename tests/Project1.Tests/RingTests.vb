@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs B1 to B8 of the ring test, clicked through the form as a user does. The ring keeps its
+''' The jobs of the ring test, clicked through the form as a user does. The ring keeps its
 ''' state between tests, so they run one at a time.
 ''' </summary>
 Public Class RingTests
