@@ -334,7 +334,6 @@ Friend Class PCI_M114G_M2X4
 		'Watch Dog ON
 		'ButWatchDog button
 		Dim sa As CM114g.SECURITY_ATTRIBUTES
-		Dim idx As Short
 		'''''''''''''''''''''''
 		' SET RING PARAMETER
 		' PARAMETER RING    : Ring Number
