@@ -103,11 +103,11 @@ Friend Class PCI_M114G_M2X4
 			For idx = 0 To 63 '前32個 指針為 0 在ActiveTable(0)  後32個 指針為 1 在ActiveTable(1)
 				If idx < 32 Then
 					If (ActiveTable(0) And (2 ^ idx)) Then
-						cmbIP.Items.Add(CStr(CInt(idx)))
+						cmbIP.Items.Add(CStr(idx))
 					End If
 				Else
 					If (ActiveTable(1) And (2 ^ (idx - 32))) Then
-						cmbIP.Items.Add(CStr(CInt(idx)))
+						cmbIP.Items.Add(CStr(idx))
 					End If
 				End If
 			Next idx
