@@ -16,17 +16,17 @@ namespace Motion_Nevagitor
             ushort[] RepStop = new ushort[64];
             const int Rep_EMG_STOP = 8;
             /// <summary>
-            /// A countdown in timer ticks shared by all cards. Move_list reloads it as the entered
+            /// A countdown in timer ticks for each card. Move_list reloads it as the card's stored
             /// delay plus one, so an entry of 3 gives 4 ticks in a delay state. An entry of 0 still
             /// gives one tick.
             /// </summary>
-            int RptDelay;
+            int[] RptDelay = new int[16];
             /// <summary>
-            /// Holds the target of the last move: 1 after a move to A, -1 after a move to B. The
-            /// timer then moves to B when it is 1 and to A otherwise, so repeated moves alternate.
+            /// Holds the target of each card's last move: 1 after a move to A, -1 after a move to
+            /// B. The timer then moves to B when it is 1 and to A otherwise, so repeated moves alternate.
             /// The go buttons preset it so that the first repeated move goes to the pressed target.
             /// </summary>
-            int RepeatDir;
+            int[] RepeatDir = new int[16];
 
             // Set while showform fills the controls, so edits are not written back
             int OnShowForm;
@@ -175,6 +175,8 @@ namespace Motion_Nevagitor
                 {
                     Global.Linear_A_Repeat[Global.giSelectCard] = 0;
                     btn_rep_stop.Enabled = false;
+                    RepGo[Global.giSelectCard * 4] = 0;
+                    RepStatus[Global.giSelectCard * 4] = 0;
                 }
             }
 
@@ -199,7 +201,7 @@ namespace Motion_Nevagitor
                 // and issues the move one tick later.
                 if (chk_rpt.Checked == true)
                 {
-                    RepeatDir = 0;
+                    RepeatDir[Global.giSelectCard] = 0;
                     // RepeatDir 0 makes the timer's first move go to A.
                     RepGo[(Global.giSelectCard * 4)] = 1;
                 }
@@ -220,13 +222,13 @@ namespace Motion_Nevagitor
 
                 // Each move restarts the delay countdown, so the delay after one leg does not
                 // carry into the next.
-                RptDelay = int.Parse(TB_rpt_delay.Text) + 1;
+                RptDelay[CardNo] = Global.Linear_A_Repeat_time[CardNo] + 1;
 
                 // Get number of selected axes
                 ushort[] chk_pos = new ushort[4];
                 int chk_cnt = 0;
                 for (int i = 0; i < 4; i++)
-                    if (chk_run_arr[i].Checked)
+                    if (Global.Linear_A_ChkSelect[CardNo * 4 + i] == 1)
                     {
                         chk_pos[chk_cnt] = (ushort)i;
                         chk_cnt++;
@@ -241,7 +243,7 @@ namespace Motion_Nevagitor
                     move2 = Global.Linear_A_Position1[CardNo * 4 + chk_pos[2]];
                     move3 = Global.Linear_A_Position1[CardNo * 4 + chk_pos[3]];
 
-                    RepeatDir = 1;
+                    RepeatDir[CardNo] = 1;
                 }
                 else
                 {
@@ -250,9 +252,9 @@ namespace Motion_Nevagitor
                     move2 = Global.Linear_A_Position2[CardNo * 4 + chk_pos[2]];
                     move3 = Global.Linear_A_Position2[CardNo * 4 + chk_pos[3]];
 
-                    RepeatDir = -1;
+                    RepeatDir[CardNo] = -1;
                 }
-                if (chk_svacc.Checked)
+                if (Global.Linear_A_ChkSCurve[CardNo] == 1)
                 {
                     switch (chk_cnt)
                     {
@@ -381,7 +383,7 @@ namespace Motion_Nevagitor
                 if (chk_rpt.Checked == true)
                 {
                     // RepeatDir 1 makes the timer's first move go to B.
-                    RepeatDir = 1;
+                    RepeatDir[Global.giSelectCard] = 1;
                     RepGo[Global.giSelectCard * 4] = 1;
                 }
                 else
@@ -417,7 +419,7 @@ namespace Motion_Nevagitor
                                 }
                             case 1:
                                 {
-                                    if (RepeatDir == 1)
+                                    if (RepeatDir[i] == 1)
                                         Move_list((ushort)i, 0);
                                     else
                                         Move_list((ushort)i, 1);
@@ -468,14 +470,14 @@ namespace Motion_Nevagitor
                                 {
                                     // Counts down the delay after the first move. The next tick
                                     // issues the return move.
-                                    RptDelay = RptDelay - 1;
-                                    if (RptDelay <= 0)
+                                    RptDelay[i] = RptDelay[i] - 1;
+                                    if (RptDelay[i] <= 0)
                                         RepStatus[i * 4] = 4;
                                     break;
                                 }
                             case 4:
                                 {
-                                    if (RepeatDir == 1)
+                                    if (RepeatDir[i] == 1)
                                         Move_list((ushort)i, 0);
                                     else
                                         Move_list((ushort)i, 1);
@@ -526,8 +528,8 @@ namespace Motion_Nevagitor
                                 {
                                     // After the delay, state 1 starts the next cycle in the
                                     // direction set by RepeatDir.
-                                    RptDelay = RptDelay - 1;
-                                    if (RptDelay <= 0)
+                                    RptDelay[i] = RptDelay[i] - 1;
+                                    if (RptDelay[i] <= 0)
                                         RepStatus[i * 4] = 1;
                                     break;
                                 }
@@ -540,14 +542,12 @@ namespace Motion_Nevagitor
                                     RepStatus[i * 4] = 0;
                                     break;
                                 }
-                            // Uses the checkboxes of the displayed card for whichever card i is
-                            // being stopped.
                             case Rep_EMG_STOP:
                                 {
                                     // 只針對有軸被勾選的做急停，避免針對沒有mapping到軸的device做急停
                                     for (int j = 0; j < 4; j++)
                                     {
-                                        if (chk_run_arr[j].Checked == true)
+                                        if (Global.Linear_A_ChkSelect[i * 4 + j] == 1)
                                         {
                                             ZendaVex.ZendaVex_code.dalreto_emg_stop((ushort)i, (ushort)j);
                                             TB_SHOW.Text = ZendaVex.ZendaVex_code_txt.dalreto_emg_stop_txt((ushort)i, (ushort)j);

@@ -3,6 +3,7 @@ using System.Windows.Forms;
 using Motion_Nevagitor;
 using Motion_Nevagitor.Motion;
 using Xunit;
+using ZendaVex;
 
 public class MotionFormTests
 {
@@ -58,6 +59,61 @@ public class MotionFormTests
             Card.WaitDone();
 
             Assert.Equal(end, Enumerable.Range(0, 4).Select(i => Card.Command((ushort)i)));
+        }
+    }
+
+    // Repeats of cards 0 and 1, started together, each run and stop with their own axes,
+    // targets and delay, whichever card is shown, even with an empty delay box.
+    [Fact]
+    public void Repeat_keeps_to_its_card_while_another_is_shown()
+    {
+        using (var form = Card.Open<frmOperation_Multi_Linear_Absolute>(Global.m114gl_select))
+        {
+            Card.Get<CheckBox>(form, "chk_run0").Checked = true;
+            Card.Set(form, "TB_distA_0", 100000);
+            Card.Set(form, "TB_distB_0", 100000);
+            Card.Set(form, "TB_max_vel", 1000);
+            Card.Get<CheckBox>(form, "chk_rpt").Checked = true;
+            Card.Click(form, "btn_goA");
+            Card.Click(form, "SelectCard_btn_inc");
+            Card.Get<CheckBox>(form, "chk_run0").Checked = false;
+            Card.Get<CheckBox>(form, "chk_run1").Checked = true;
+            Card.Set(form, "TB_distA_1", 500);
+            Card.Set(form, "TB_distB_1", 0);
+            Card.Set(form, "TB_max_vel", 100000);
+            Card.Set(form, "TB_rpt_delay", 100);
+            Card.Answer(() => Card.Set(form, "TB_rpt_delay", ""));
+            Card.Get<CheckBox>(form, "chk_rpt").Checked = true;
+            Card.Click(form, "btn_goA");
+            Card.Pump(500);
+
+            int card1 = 0;
+            ZendaVex_code.dalreto_get_command(1, 1, ref card1);
+            Assert.Equal(500, card1);
+            Assert.True(Card.Busy(0));
+            Assert.False(Card.Busy(1));
+
+            Card.Click(form, "SelectCard_btn_dec");
+            Card.Click(form, "btn_stop");
+            Card.Click(form, "SelectCard_btn_inc");
+            Card.Pump(300);
+
+            Assert.False(Card.Busy(0));
+        }
+        using (var form = Card.Open<frmOperation_Multi_Linear_Relative>(Global.m114g_select))
+        {
+            Card.Get<CheckBox>(form, "chk_run0").Checked = true;
+            Card.Set(form, "TB_dist_0", 100000);
+            Card.Set(form, "TB_max_vel", 1000);
+            Card.Get<CheckBox>(form, "chk_rpt").Checked = true;
+            Card.Click(form, "btn_goA");
+            Card.Pump(300);
+            Card.Click(form, "btn_stop");
+            Card.Click(form, "SelectCard_btn_inc");
+            Card.Get<CheckBox>(form, "chk_run0").Checked = false;
+            Card.Pump(300);
+
+            Assert.False(Card.Busy(0));
         }
     }
 
@@ -174,6 +230,21 @@ public class MotionFormTests
             repeat.Checked = false;
             repeat.Checked = true;
             Card.Pump(300);
+            repeat.Checked = false;
+
+            Assert.Equal(0, Card.Command(0));
+        }
+        using (var form = Card.Open<frmOperation_Multi_Linear_Absolute>(Global.m114g_select))
+        {
+            Card.Get<CheckBox>(form, "chk_run0").Checked = true;
+            Card.Set(form, "TB_distA_0", 500);
+            Card.Set(form, "TB_max_vel", 100000);
+            var repeat = Card.Get<CheckBox>(form, "chk_rpt");
+            repeat.Checked = true;
+            Card.Click(form, "btn_goA");
+            repeat.Checked = false;
+            repeat.Checked = true;
+            Card.Pump(500);
             repeat.Checked = false;
 
             Assert.Equal(0, Card.Command(0));

@@ -508,7 +508,7 @@ namespace Motion_Nevagitor.Motion
                             //-- Better Task  2012/5/18 (B) --//
                             for (int i = 0; i < 4; i += 1)
                             {
-                                if (chk_run_arr[i].Checked)
+                                if (Global.Linear_R_ChkSelect[cardno * 4 + i] == 1)
                                 {
                                     ZendaVex.ZendaVex_code.dalreto_emg_stop(cardno, (UInt16)i);
                                     TB_SHOW.Text = ZendaVex_code_txt.dalreto_emg_stop_txt(cardno, (UInt16)i);
