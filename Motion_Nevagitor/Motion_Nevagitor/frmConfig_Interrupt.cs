@@ -372,12 +372,12 @@ namespace Motion_Nevagitor
             // interrupts on. Any other value only changes the flag and the UI.
             if (Global.hardwaresel == 1)
             {
+                Global.dlgM114g = new CM114g.InterruptDelegate(Global.CallBackProcM114G);
                 for (int i = 0; i < Global.giNumberOfCard; i++)
                 {
                     // hEvent is indexed with a stride of 4 per card in the loop, matching
                     // int_factor's four entries per card.
                     ZendaVex.ZendaVex_code.dalreto_int_enable(Global.giSelectCardArrary[i], ref Global.hEvent[4*i]);
-                    Global.dlgM114g = new CM114g.InterruptDelegate(Global.CallBackProcM114G);
                     CM114g.CS_m114g_link_interrupt((short)Global.giSelectCardArrary[i], Global.dlgM114g);
 
                     for (int j = 0; j < 4; j++)
@@ -391,12 +391,12 @@ namespace Motion_Nevagitor
             }
             else if (Global.hardwaresel == 2)
             {
+                Global.dlgM114gl = new CPCI_M114GL.PM114GLUserCbk(Global.CallBackProcM114GL);
                 for (int i = 0; i < Global.giNumberOfCard; i++)
                 {
                     CPCI_M114GL.CS_M114GL_int_control(Global.giSelectCardArrary[i], 2);
                     ZendaVex.ZendaVex_code.dalreto_int_enable(Global.giSelectCardArrary[i], ref Global.hEvent[4*i]);
 
-                    Global.dlgM114gl = new CPCI_M114GL.PM114GLUserCbk(Global.CallBackProcM114GL);
                     CPCI_M114GL.CS_M114GL_int_link(Global.giSelectCardArrary[i], Global.dlgM114gl);
                                       
                     for (int j = 0; j < 4; j++)

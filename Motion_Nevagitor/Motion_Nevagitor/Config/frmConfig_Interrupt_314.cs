@@ -258,11 +258,11 @@ namespace Motion_Nevagitor.Config
             int i, j;
             if(Global.hardwaresel == (int)Global.hardware.HW_314)
             {
+                // A static field keeps the one delegate that all cards share reachable while the
+                // driver holds it for callbacks.
+                Global.dlgM314 = new PCI_M314.CPCI_M314.PM314UserCbk(Global.CallBackProcM314);
                 for (i = 0; i < Global.giNumberOfCard; i++)
                 {
-                    Global.dlgM314 = new PCI_M314.CPCI_M314.PM314UserCbk(Global.CallBackProcM314);
-                    // A static field keeps the delegate reachable while the driver holds it for
-                    // callbacks.
                     PCI_M314.CPCI_M314.CS_m314_link_interrupt(Global.giSelectCardArrary[i], Global.dlgM314);
                     for (j = 0; j < 4; j++)
                     {
